@@ -11,20 +11,20 @@ namespace WbemScripting
 	[TypeLibType(4176)]
 	public interface ISWbemProperty
 	{
-		[MethodImpl(MethodImplOptions.InternalCall)]
-		[return: MarshalAs(UnmanagedType.Struct)]
-		[DispId(0)]
-		[SpecialName]
-		object get_Value();
-
 		/// <summary>
-		/// Value is passed by reference as a VARIANT; the getter and setter share DispId 0, which
+		/// Value crosses as a VARIANT; the getter and setter share DispId 0, which
 		/// makes Value the default member that late-bound callers reach without naming it.
 		/// </summary>
-		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(0)]
-		[SpecialName]
-		void set_Value([In] [MarshalAs(UnmanagedType.Struct)] ref object varValue);
+		object Value
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Struct)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[param: In, MarshalAs(UnmanagedType.Struct)]
+			set;
+		}
 	}
 	[ComImport]
 	[Guid("DEA0A7B2-D4BA-11D1-8B09-00600806D9B6")]
@@ -63,16 +63,16 @@ namespace WbemScripting
 	[DefaultMember("Value")]
 	public interface ISWbemQualifier
 	{
-		[MethodImpl(MethodImplOptions.InternalCall)]
-		[return: MarshalAs(UnmanagedType.Struct)]
 		[DispId(0)]
-		[SpecialName]
-		object get_Value();
-
-		[MethodImpl(MethodImplOptions.InternalCall)]
-		[DispId(0)]
-		[SpecialName]
-		void set_Value([In] [MarshalAs(UnmanagedType.Struct)] ref object varValue);
+		object Value
+		{
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[return: MarshalAs(UnmanagedType.Struct)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall)]
+			[param: In, MarshalAs(UnmanagedType.Struct)]
+			set;
+		}
 	}
 	[TypeLibType(4304)]
 	[ComImport]

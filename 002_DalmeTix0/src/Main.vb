@@ -6,6 +6,9 @@ Imports System.IO
 ''' child before showing the next, and navTxt holds the path of that single screen.
 ''' </summary>
 Public Class Main
+    ' The licence server's address, user and database, kept encoded for getlisensi. The maker's
+    ' encoded values are not part of this source, so they are empty.
+    Public ServerMysql As String = "", UsernameMysql As String = "", DatabaseMysql As String = ""
 
     Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

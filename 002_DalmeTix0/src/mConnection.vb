@@ -1,0 +1,28 @@
+Imports System.Data.SQLite
+Imports System.IO
+
+''' <summary>
+''' The connection, command, reader and adapter that every screen shares, on data_storage.sqlite3
+''' in the working folder (the file Main's backup and restore copy).
+''' </summary>
+Module mConnection
+    Public conn As SQLiteConnection
+    Public cmd As SQLiteCommand
+    Public dr As SQLiteDataReader
+    Public da As SQLiteDataAdapter
+
+    ''' <summary>
+    ''' Opens conn, creating the database from schema.sql beside the program when the file does
+    ''' not exist yet.
+    ''' </summary>
+    Public Sub Connect()
+        Dim baru As Boolean = Not File.Exists("data_storage.sqlite3")
+        If conn Is Nothing Then conn = New SQLiteConnection("Data Source=data_storage.sqlite3; Version=3;")
+        If conn.State <> ConnectionState.Open Then conn.Open()
+        If baru Then
+            Using buat As New SQLiteCommand(File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "schema.sql")), conn)
+                buat.ExecuteNonQuery()
+            End Using
+        End If
+    End Sub
+End Module

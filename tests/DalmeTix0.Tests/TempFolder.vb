@@ -1,0 +1,24 @@
+Imports System.IO
+
+''' <summary>
+''' Makes a fresh folder the working directory, where the program keeps data_storage.sqlite3, and
+''' puts the old one back afterwards.
+''' </summary>
+Public Class TempFolder
+    Implements IDisposable
+
+    Private ReadOnly lama As String = Directory.GetCurrentDirectory()
+    Public ReadOnly Path As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalmetix-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Directory.CreateDirectory(Path)
+        Directory.SetCurrentDirectory(Path)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If DalmeTix._0.mConnection.conn IsNot Nothing Then DalmeTix._0.mConnection.conn.Close()
+        Directory.SetCurrentDirectory(lama)
+        Data.SQLite.SQLiteConnection.ClearAllPools()
+        Directory.Delete(Path, True)
+    End Sub
+End Class
