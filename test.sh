@@ -5,9 +5,11 @@ set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build DalmeTix0.slnx -nologo -v quiet
 out=tests/DalmeTix0.Tests/bin/Debug/net48
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+# The runner sits beside the tests, so Application.StartupPath is that folder, as it is the
+# program's own folder when it runs.
+cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out"/
 set +e
-(cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono "$runner" DalmeTix0.Tests.dll -noshadow -parallel none -xml results.xml)
+(cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono xunit.console.exe DalmeTix0.Tests.dll ${XARGS:-} -noshadow -parallel none -xml results.xml)
 code=$?
 set -e
 python3 - "$out/results.xml" <<'PY'

@@ -17,7 +17,9 @@ Module mConnection
     ''' </summary>
     Public Sub Connect()
         Dim baru As Boolean = Not File.Exists("data_storage.sqlite3")
-        If conn Is Nothing Then conn = New SQLiteConnection("Data Source=data_storage.sqlite3; Version=3;")
+        ' With pooling, Close resets the statements of readers that a screen left open, so their
+        ' read lock does not make later writes find the database locked.
+        If conn Is Nothing Then conn = New SQLiteConnection("Data Source=data_storage.sqlite3; Version=3; Pooling=True;")
         If conn.State <> ConnectionState.Open Then conn.Open()
         If baru Then
             Using buat As New SQLiteCommand(File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "schema.sql")), conn)

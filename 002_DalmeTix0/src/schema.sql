@@ -1,7 +1,9 @@
 -- The tables and columns that the program's SQL names. Connect() runs this file when
 -- data_storage.sqlite3 does not exist yet. Dates are kept as yyyy-MM-dd text.
 CREATE TABLE settings (id TEXT PRIMARY KEY, bussiness_name TEXT, city TEXT, province TEXT, telephone TEXT, address TEXT, logo BLOB);
-INSERT INTO settings (id, bussiness_name, city, province, telephone, address) VALUES ('settings_id', 'DalmeTix', '', '', '', '');
+-- The logo starts as a blank 1x1 picture: Pengaturan reads it as an image when it opens.
+INSERT INTO settings (id, bussiness_name, city, province, telephone, address, logo) VALUES ('settings_id', 'DalmeTix', '', '', '', '',
+    X'89504E470D0A1A0A0000000D49484452000000010000000108000000003A7E9B550000000A49444154789C63F80F0001010100B138F6140000000049454E44AE426082');
 CREATE TABLE users (id INTEGER PRIMARY KEY AUTOINCREMENT, name TEXT, username TEXT UNIQUE, password TEXT, role INTEGER);
 -- Role 1 is Super Admin (see getRoleStr). Sign in as admin / admin.
 INSERT INTO users (name, username, password, role) VALUES ('Administrator', 'admin', 'admin', 1);

@@ -21,7 +21,8 @@ Public Class Dialogs
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             If form.GetType().Name <> "MessageBoxForm" Then Continue For
             Texts.Add(CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)))
-            form.DialogResult = If(form.Controls.OfType(Of Button).Any(Function(b) b.DialogResult = answer), answer, DialogResult.OK)
+            Dim tombol = form.Controls.OfType(Of Button).ToList()
+            tombol.Find(Function(b) b.Text.Replace("&", "") = answer.ToString() OrElse tombol.Count = 1).PerformClick()
         Next
     End Sub
 

@@ -16,6 +16,10 @@ Public Class TempFolder
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' A test that failed halfway leaves its screens open; the next one starts from none.
+        For Each form In Application.OpenForms.Cast(Of Form)().ToList()
+            form.Dispose()
+        Next
         If DalmeTix._0.mConnection.conn IsNot Nothing Then DalmeTix._0.mConnection.conn.Close()
         Directory.SetCurrentDirectory(lama)
         Data.SQLite.SQLiteConnection.ClearAllPools()

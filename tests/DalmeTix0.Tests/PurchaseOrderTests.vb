@@ -1,0 +1,104 @@
+Imports System.IO
+Imports DalmeTix._0
+
+Public Class PurchaseOrderTests
+    ''' <summary>Opens Operasional > Daftar PO and selects the first order in progress.</summary>
+    Private Function OrderList(ByVal utama As Main) As Purchase_order
+        utama.DaftarPOToolStripMenuItem.PerformClick()
+        Dim daftar = utama.MdiChildren.OfType(Of Purchase_order)().Single()
+        WaitForLoad(utama)
+        daftar.lv.Items(0).Selected = True
+        Return daftar
+    End Function
+
+    <Fact>
+    Public Sub AddPo_SavesTheOrderWithItsItemsAndRefusesAnIncompleteOne()
+        Using folder As New TempFolder(), boxes As New Dialogs()
+            SeedOrderLists()
+            Dim utama = SignIn()
+            utama.TambahToolStripMenuItem.PerformClick()
+            Dim layar = utama.MdiChildren.OfType(Of Add_po)().Single()
+            WaitForLoad(utama)
+            layar.savebtn.PerformClick()
+            Assert.Equal({"Data Belum Lengkap"}, boxes.Texts)
+            layar.colorTxt.Text = "Hitam"
+            layar.materialTxt.Text = "Cotton 30s"
+            layar.cut_patternTxt.Text = "Reguler"
+            For Each baris In {(0, 0, "12"), (1, 1, "24")}
+                layar.ordersTypeCmb.SelectedIndex = baris.Item1
+                layar.sizeCmb.SelectedIndex = baris.Item2
+                layar.qtyTxt.Text = baris.Item3
+                layar.addbtn.PerformClick()
+            Next
+            layar.dpTxt.Text = "150000"
+            Assert.Equal("36", layar.gtotalTxt.Text)
+            Assert.Equal("150,000", layar.dpTxt.Text)
+            layar.savebtn.PerformClick()
+            Assert.Equal("Data berhasil disimpan", boxes.Texts.Last())
+            Assert.Equal("Hitam|150000|Proses", Sql("SELECT fabric_color || '|' || dp || '|' || status FROM purchase_orders"))
+            Assert.Equal("Anak L 12, Dewasa M 24", Sql("SELECT group_concat(order_type || ' ' || size || ' ' || qty, ', ') FROM (SELECT * FROM po_items" &
+                " JOIN order_types ON order_types.id = order_type_id JOIN sizes ON sizes.id = size_id ORDER BY order_type)"))
+            utama.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseOrder_EditsTheOrderInAddPo()
+        Using folder As New TempFolder(), boxes As New Dialogs()
+            SeedOrder()
+            Dim utama = SignIn()
+            Dim daftar = OrderList(utama)
+            daftar.ubahCMproses.PerformClick()
+            Dim layar = utama.MdiChildren.OfType(Of Add_po)().Single()
+            WaitForLoad(utama)
+            Assert.Equal("Hitam", layar.colorTxt.Text)
+            Assert.Equal("36", layar.gtotalTxt.Text)
+            layar.colorTxt.Text = "Putih"
+            layar.savebtn.PerformClick()
+            Assert.Equal({"Data berhasil diubah"}, boxes.Texts)
+            Assert.Equal("Putih", Sql("SELECT fabric_color FROM purchase_orders WHERE id = 1"))
+            Assert.Equal(36L, Sql("SELECT sum(qty) FROM po_items WHERE po_id = 1"))
+            utama.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseOrder_DeletesTheOrderAfterConfirmation()
+        Using folder As New TempFolder(), boxes As New Dialogs()
+            SeedOrder()
+            Dim utama = SignIn()
+            Dim daftar = OrderList(utama)
+            daftar.hapusCMproses.PerformClick()
+            WaitFor(Function() daftar.lv.Items.Count = 0)
+            Assert.Equal({"Hapus dari daftar Purchase Order?", "Data berhasil dihapus"}, boxes.Texts)
+            Assert.Equal(0L, Sql("SELECT COUNT(*) FROM purchase_orders"))
+            utama.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintPo_ShowsTheOrderInTheReport()
+        Using folder As New TempFolder(), boxes As New Dialogs()
+            SeedOrder()
+            Dim pengaturan As New Settings()
+            pengaturan.Show()
+            pengaturan.telephoneTxt.Text = "0227"
+            pengaturan.cityTxt.Text = "Bandung"
+            pengaturan.provinceTxt.Text = "Jawa Barat"
+            pengaturan.addressTxt.Text = "Jl. Asia Afrika 8"
+            pengaturan.savebtn.PerformClick()
+            Dim cetak As New print_po()
+            cetak.LoadData("1")
+            ' The program reads back from its working folder what it wrote beside itself, as when it is started from its own folder.
+            Directory.SetCurrentDirectory(Application.StartupPath)
+            cetak.Show()
+            Dim laporan = cetak.ReportViewer1.RenderedText
+            For Each nilai In {"customer: Budi", "model: Kaos", "date: 05/03/2026", "finish_date: 20/03/2026", "color: Hitam", "total: 36", "Dewasa | L | 12", "Anak | M | 24", "DalmeTix | Bandung | Jawa Barat | Jl. Asia Afrika 8 | 0227 | ("}
+                Assert.Contains(nilai, laporan)
+            Next
+            Assert.Equal({"Data berhasil diubah"}, boxes.Texts)
+            cetak.Close()
+            pengaturan.Close()
+        End Using
+    End Sub
+End Class

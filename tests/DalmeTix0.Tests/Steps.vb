@@ -1,0 +1,76 @@
+Imports System.Data.SQLite
+Imports DalmeTix._0
+
+''' <summary>
+''' What the tests do as a user does: sign in, wait while the screens' timers load them, and put
+''' rows in the program's database.
+''' </summary>
+Public Module Steps
+    ''' <summary>Runs one statement on data_storage.sqlite3 with its values bound as @p0, @p1, ...</summary>
+    Public Function Sql(ByVal text As String, ParamArray values() As Object) As Object
+        Connect()
+        Dim command As New SQLiteCommand(text, conn)
+        For i = 0 To values.Length - 1
+            command.Parameters.AddWithValue("@p" & i, values(i))
+        Next
+        Dim result = command.ExecuteScalar()
+        conn.Close()
+        Return result
+    End Function
+
+    ''' <summary>Lets the forms and their timers run until the condition holds, at most ten seconds.</summary>
+    Public Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim limit = Date.Now.AddSeconds(10)
+        While Not condition()
+            If Date.Now > limit Then Throw New TimeoutException()
+            Application.DoEvents()
+            Threading.Thread.Sleep(1)
+        End While
+    End Sub
+
+    ''' <summary>Waits while a screen's Timer1 runs Main's progress bar up and back to hidden: the screen has loaded.</summary>
+    Public Sub WaitForLoad(ByVal utama As Main)
+        WaitFor(Function() utama.TSProgressBar.Visible)
+        WaitFor(Function() Not utama.TSProgressBar.Visible)
+    End Sub
+
+    ''' <summary>Opens Main and signs in as admin through its login screen.</summary>
+    Public Function SignIn() As Main
+        Dim utama = Global.DalmeTix._0.My.MyProject.Forms.Main
+        utama.Show()
+        Dim masuk = utama.MdiChildren.OfType(Of login)().Single()
+        masuk.usernameTxt.Text = "admin"
+        masuk.passwordTxt.Text = "admin"
+        masuk.loginbtn.PerformClick()
+        Return utama
+    End Function
+
+    ''' <summary>The lists a purchase order picks from: one customer, model, type, label, press and cash account, two order types and two sizes.</summary>
+    Public Sub SeedOrderLists()
+        Sql("INSERT INTO customers (name, address, city, province, telephone) VALUES (@p0, 'Jl. Merdeka 1', 'Bandung', 'Jawa Barat', '0221')", "Budi")
+        Sql("INSERT INTO models (model) VALUES (@p0)", "Kaos")
+        Sql("INSERT INTO types (printing_type) VALUES (@p0)", "Plastisol")
+        Sql("INSERT INTO labels (printing_label) VALUES (@p0)", "Leher")
+        Sql("INSERT INTO press (printing_press) VALUES (@p0)", "Manual")
+        Sql("INSERT INTO cashs (name) VALUES (@p0)", "Kas Besar")
+        Sql("INSERT INTO order_types (order_type) VALUES (@p0), (@p1)", "Dewasa", "Anak")
+        Sql("INSERT INTO sizes (size) VALUES (@p0), (@p1)", "L", "M")
+    End Sub
+
+    ''' <summary>Purchase order 1 over those lists, with 12 Dewasa L and 24 Anak M.</summary>
+    Public Sub SeedOrder()
+        SeedOrderLists()
+        Sql("INSERT INTO purchase_orders (id, date, customer_id, model_id, fabric_color, material, cut_pattern, catalog, type_id, label_id, press_id, note, sew_label, sew_rib," &
+            " sew_stick, sew_opp, packing_hantag, packing_pricetag, packing_hanger, packing_opp, finish_date, dp, cash_id, img) VALUES (1, '2026-03-05', 1, 1, @p0, 'Cotton 30s'," &
+            " 'Reguler', 'K-7', 1, 1, 1, '', '', '', '', '', '', '', '', '', '2026-03-20', 150000, 1, @p1)", "Hitam", Photo())
+        Sql("INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (1, 1, 1, 1, 12), (2, 1, 2, 2, 24)")
+    End Sub
+
+    ''' <summary>A small JPEG, as Add_po stores the order's photo.</summary>
+    Public Function Photo() As Byte()
+        Using gambar As New Bitmap(4, 4), isi As New IO.MemoryStream()
+            gambar.Save(isi, Imaging.ImageFormat.Jpeg)
+            Return isi.ToArray()
+        End Using
+    End Function
+End Module
