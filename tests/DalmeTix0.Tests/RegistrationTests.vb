@@ -48,4 +48,28 @@ Public Class RegistrationTests
             layar.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Getlisensi_SendAndCheckEndInRefusals()
+        Using boxes As New Dialogs()
+            Dim layar As New getlisensi()
+            layar.Show()
+            layar.txtNama.Text = "Budi"
+            layar.txtEmail.Text = "budi@contoh.id"
+            layar.txtHp.Text = "0812"
+            layar.txtCaptcha.Text = layar.lblCaptcha.Text
+            layar.CheckBox1.Checked = True
+            layar.btnKirim.PerformClick()
+            layar.TabControl1.SelectedIndex = 1
+            layar.Button1.PerformClick()
+            layar.btnConnect.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(3, boxes.Texts.Count)
+            Assert.All(boxes.Texts.Take(2), Sub(t) Assert.StartsWith("Hubungkan aplikasi ke jaringan terlebih dahulu.", t))
+            Assert.StartsWith("Periksa koneksi jaringan anda", boxes.Texts(2))
+            Assert.Equal("Reconnecting", layar.btnConnect.Text)
+            Assert.Equal("", layar.txtKodelisensi.Text)
+            layar.Close()
+        End Using
+    End Sub
 End Class
