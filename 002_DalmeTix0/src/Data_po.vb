@@ -43,14 +43,15 @@ Public Class Data_po
     End Function
 
     Protected Overrides Sub Segarkan_Pemilik()
-        If Not TypeOf Owner Is Add_po Then Exit Sub
-        With CType(Owner, Add_po)
-            .dtcmb_models(modelTxt.Text)
-            .dtcmb_size(sizeTxt.Text)
-            .dtcmb_orders_types(typeTxt.Text)
-            .dtcmb_types(jenisTxt.Text)
-            .dtcmb_labels(labelTxt.Text)
-            .dtcmb_press(pressTxt.Text)
-        End With
+        For Each pemilik In Application.OpenForms.OfType(Of Add_po)().ToList()
+            With pemilik
+                .dtcmb_models(modelTxt.Text)
+                .dtcmb_size(sizeTxt.Text)
+                .dtcmb_orders_types(typeTxt.Text)
+                .dtcmb_types(jenisTxt.Text)
+                .dtcmb_labels(labelTxt.Text)
+                .dtcmb_press(pressTxt.Text)
+            End With
+        Next
     End Sub
 End Class

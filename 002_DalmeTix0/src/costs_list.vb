@@ -13,6 +13,8 @@ Public Class costs_list
     End Sub
 
     Protected Overrides Sub Segarkan_Pemilik()
-        If TypeOf Owner Is add_production_costs Then CType(Owner, add_production_costs).dtcmb_costs("")
+        For Each pemilik In Application.OpenForms.OfType(Of add_production_costs)().ToList()
+            pemilik.dtcmb_costs("")
+        Next
     End Sub
 End Class

@@ -89,10 +89,13 @@ Public Class units
 
     ''' <summary>
     ''' add_items' unit combo then shows the units as they are now, with the one saved last
-    ''' selected.
+    ''' selected. The open forms are searched, because a dialog shown from another dialog or an
+    ''' MDI child does not always have that form as its Owner.
     ''' </summary>
     Protected Overridable Sub Segarkan_Pemilik()
-        If TypeOf Owner Is add_items Then CType(Owner, add_items).dtcmb_units(If(terakhir <> "", terakhir, CType(Owner, add_items).satuanCmb.Text))
+        For Each pemilik In Application.OpenForms.OfType(Of add_items)().ToList()
+            pemilik.dtcmb_units(If(terakhir <> "", terakhir, pemilik.satuanCmb.Text))
+        Next
     End Sub
 
     Private Sub units_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed

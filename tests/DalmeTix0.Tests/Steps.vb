@@ -34,6 +34,21 @@ Public Module Steps
         WaitFor(Function() Not utama.TSProgressBar.Visible)
     End Sub
 
+    ''' <summary>
+    ''' Runs the steps on the dialog of type T once it is shown, from inside its modal loop: set it
+    ''' up before the click that opens the dialog.
+    ''' </summary>
+    Public Sub OnDialog(Of T As Form)(ByVal steps As Action(Of T))
+        Dim timer As New Timer With {.Interval = 20}
+        AddHandler timer.Tick, Sub()
+                                   Dim layar = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If layar Is Nothing Then Return
+                                   timer.Dispose()
+                                   steps(layar)
+                               End Sub
+        timer.Start()
+    End Sub
+
     ''' <summary>Opens Main and signs in as admin through its login screen.</summary>
     Public Function SignIn() As Main
         Dim utama = Global.DalmeTix._0.My.MyProject.Forms.Main

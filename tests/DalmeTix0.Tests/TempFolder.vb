@@ -20,6 +20,13 @@ Public Class TempFolder
         For Each form In Application.OpenForms.Cast(Of Form)().ToList()
             form.Dispose()
         Next
+        ' The dialogs the program shows through My.Forms stay there, hidden, after they close.
+        Dim forms = Global.DalmeTix._0.My.MyProject.Forms
+        For Each field In forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If Not GetType(Form).IsAssignableFrom(field.FieldType) Then Continue For
+            CType(field.GetValue(forms), Form)?.Dispose()
+            field.SetValue(forms, Nothing)
+        Next
         If DalmeTix._0.mConnection.conn IsNot Nothing Then DalmeTix._0.mConnection.conn.Close()
         Directory.SetCurrentDirectory(lama)
         Data.SQLite.SQLiteConnection.ClearAllPools()
