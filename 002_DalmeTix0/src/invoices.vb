@@ -34,10 +34,15 @@ Public Class invoices
     End Sub
 
     Private Sub UbahToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UbahToolStripMenuItem.Click
+        Dim poId As String = lv.SelectedItems(0).SubItems(2).Text
         With add_invoice
             .savebtn.Text = "Update"
             .poCmb.Visible = False
-            .showEdit(lv.SelectedItems(0).SubItems(2).Text)
+            ' The invoiced order is the combo's only entry, chosen, as Up_date and SetPrice read it.
+            .poCmb.Items.Clear()
+            .poCmb.Items.Add(New DictionaryEntry(lv.SelectedItems(0).SubItems(3).Text & " - " & poId, poId))
+            .poCmb.SelectedIndex = 0
+            .showEdit(poId)
             .ShowDialog(Me)
         End With
     End Sub

@@ -15,7 +15,7 @@ Public Class ModulesTests
 
     <Fact>
     Public Sub Connect_CreatesTheSchemaInAFreshFolder()
-        Using folder As New TempFolder()
+        Using folder As New ProgramFolder()
             Connect()
             cmd = New SQLite.SQLiteCommand("SELECT bussiness_name FROM settings WHERE id = 'settings_id'", conn)
             Assert.Equal("DalmeTix", cmd.ExecuteScalar())

@@ -1,4 +1,3 @@
-Imports System.IO
 Imports DalmeTix._0
 
 Public Class PurchaseOrderTests
@@ -13,7 +12,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub AddPo_SavesTheOrderWithItsItemsAndRefusesAnIncompleteOne()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrderLists()
             Dim utama = SignIn()
             utama.TambahToolStripMenuItem.PerformClick()
@@ -44,7 +43,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub PurchaseOrder_EditsTheOrderInAddPo()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
             Dim utama = SignIn()
             Dim daftar = OrderList(utama)
@@ -64,7 +63,7 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub PurchaseOrder_DeletesTheOrderAfterConfirmation()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
             Dim utama = SignIn()
             Dim daftar = OrderList(utama)
@@ -78,19 +77,11 @@ Public Class PurchaseOrderTests
 
     <Fact>
     Public Sub PrintPo_ShowsTheOrderInTheReport()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
-            Dim pengaturan As New Settings()
-            pengaturan.Show()
-            pengaturan.telephoneTxt.Text = "0227"
-            pengaturan.cityTxt.Text = "Bandung"
-            pengaturan.provinceTxt.Text = "Jawa Barat"
-            pengaturan.addressTxt.Text = "Jl. Asia Afrika 8"
-            pengaturan.savebtn.PerformClick()
+            SaveBusinessProfile()
             Dim cetak As New print_po()
             cetak.LoadData("1")
-            ' The program reads back from its working folder what it wrote beside itself, as when it is started from its own folder.
-            Directory.SetCurrentDirectory(Application.StartupPath)
             cetak.Show()
             Dim laporan = cetak.ReportViewer1.RenderedText
             For Each nilai In {"customer: Budi", "model: Kaos", "date: 05/03/2026", "finish_date: 20/03/2026", "color: Hitam", "total: 36", "Dewasa | L | 12", "Anak | M | 24", "DalmeTix | Bandung | Jawa Barat | Jl. Asia Afrika 8 | 0227 | ("}
@@ -98,7 +89,6 @@ Public Class PurchaseOrderTests
             Next
             Assert.Equal({"Data berhasil diubah"}, boxes.Texts)
             cetak.Close()
-            pengaturan.Close()
         End Using
     End Sub
 End Class

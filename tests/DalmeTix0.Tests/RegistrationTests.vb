@@ -4,7 +4,7 @@ Imports DalmeTix._0
 Public Class RegistrationTests
     <Fact>
     Public Sub CekReg_RefusesTheSaveAfterTheTrialAllowance()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = Global.DalmeTix._0.My.MyProject.Forms.Main
             utama.Show()
             Dim daftar As New Cashs With {.MdiParent = utama}

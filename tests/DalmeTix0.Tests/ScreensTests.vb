@@ -3,7 +3,7 @@ Imports DalmeTix._0
 Public Class ScreensTests
     <Fact>
     Public Sub Login_EnablesTheMenuOnlyForAMatchingUser()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = Global.DalmeTix._0.My.MyProject.Forms.Main
             utama.Show()
             Dim masuk = utama.MdiChildren.OfType(Of login)().Single()
@@ -23,7 +23,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub GantiPass_ChangesThePasswordOnlyAfterTheOldOne()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = SignIn()
             OnDialog(Of ganti_pass)(Sub(layar)
                                         For Each isian In {({"salah", "baru1", "baru1"}), ({"admin", "baru1", "baru2"}), ({"admin", "baru1", "baru1"})}
@@ -42,7 +42,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Users_AddsAUserAndKeepsTheLastSuperAdmin()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = SignIn()
             utama.DaftarPenggunaToolStripMenuItem.PerformClick()
             Dim daftar = utama.MdiChildren.OfType(Of Users)().Single()
@@ -71,7 +71,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub AboutBox_ShowsTheProgramsAssemblyInformation()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = SignIn()
             Dim nama As String = Nothing
             OnDialog(Of AboutBox1)(Sub(layar)
@@ -86,7 +86,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Customers_AddsEditsAndDeletesACustomer()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = SignIn()
             utama.PelangganToolStripMenuItem.PerformClick()
             Dim layar = utama.MdiChildren.OfType(Of Customers)().Single()
@@ -110,7 +110,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub DataPo_AddsAModelThatAddPoThenOffers()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrderLists()
             Dim utama = SignIn()
             utama.TambahToolStripMenuItem.PerformClick()
@@ -133,7 +133,7 @@ Public Class ScreensTests
 
     <Fact>
     Public Sub Items_AddsAnItemWithAUnitMadeInUnits()
-        Using folder As New TempFolder(), boxes As New Dialogs()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = SignIn()
             utama.BahanItemToolStripMenuItem.PerformClick()
             Dim daftar = utama.MdiChildren.OfType(Of Items)().Single()

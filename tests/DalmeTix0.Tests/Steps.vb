@@ -6,6 +6,9 @@ Imports DalmeTix._0
 ''' rows in the program's database.
 ''' </summary>
 Public Module Steps
+    ''' <summary>The first failure inside a dialog that OnDialog drove.</summary>
+    Public Gagal As Exception
+
     ''' <summary>Runs one statement on data_storage.sqlite3 with its values bound as @p0, @p1, ...</summary>
     Public Function Sql(ByVal text As String, ParamArray values() As Object) As Object
         Connect()
@@ -44,7 +47,13 @@ Public Module Steps
                                    Dim layar = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
                                    If layar Is Nothing Then Return
                                    timer.Dispose()
-                                   steps(layar)
+                                   Try
+                                       steps(layar)
+                                   Catch ex As Exception
+                                       ' Raised inside the dialog's loop, the failure would be lost: the test's ProgramFolder raises it at its end.
+                                       Gagal = If(Gagal, ex)
+                                       layar.Close()
+                                   End Try
                                End Sub
         timer.Start()
     End Sub
@@ -80,6 +89,37 @@ Public Module Steps
             " 'Reguler', 'K-7', 1, 1, 1, '', '', '', '', '', '', '', '', '', '2026-03-20', 150000, 1, @p1)", "Hitam", Photo())
         Sql("INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (1, 1, 1, 1, 12), (2, 1, 2, 2, 24)")
     End Sub
+
+    ''' <summary>Order 1 priced at 50,000 and 40,000 a piece, with its invoice (delivery 25,000, discount 60,000) and, unless told not to, its receivable of 1,375,000.</summary>
+    Public Sub SeedInvoice(Optional ByVal piutang As Boolean = True)
+        SeedOrder()
+        Sql("UPDATE po_items SET price = @p0, total_price = @p0 * qty WHERE id = 1", 50000)
+        Sql("UPDATE po_items SET price = @p0, total_price = @p0 * qty WHERE id = 2", 40000)
+        Sql("INSERT INTO invoices (po_id, total, delivery_cost, discount, grand_total) VALUES (1, @p0, @p1, @p2, @p3)", 1560000, 25000, 60000, 1525000)
+        If piutang Then Sql("INSERT INTO accounts_receivables (po_id, invoice_id, total) VALUES (1, 1, @p0)", 1375000)
+    End Sub
+
+    ''' <summary>Saves the business profile in Pengaturan, which writes dp.xml for the reports.</summary>
+    Public Sub SaveBusinessProfile()
+        Dim pengaturan As New Settings()
+        pengaturan.Show()
+        pengaturan.telephoneTxt.Text = "0227"
+        pengaturan.cityTxt.Text = "Bandung"
+        pengaturan.provinceTxt.Text = "Jawa Barat"
+        pengaturan.addressTxt.Text = "Jl. Asia Afrika 8"
+        pengaturan.savebtn.PerformClick()
+        pengaturan.Close()
+    End Sub
+
+    ''' <summary>Does what a double click or a key press on the control does, through its protected On... method.</summary>
+    Public Sub Raise(ByVal kontrol As Control, ByVal metode As String, ByVal args As EventArgs)
+        kontrol.GetType().GetMethod(metode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(kontrol, {args})
+    End Sub
+
+    ''' <summary>The rows of a list as text, cells joined by " | ", from the given column on.</summary>
+    Public Function Rows(ByVal lv As ListView, Optional ByVal dari As Integer = 1) As IEnumerable(Of String)
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) String.Join(" | ", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(dari).Select(Function(c) c.Text))).ToList()
+    End Function
 
     ''' <summary>A small JPEG, as Add_po stores the order's photo.</summary>
     Public Function Photo() As Byte()

@@ -1,18 +1,28 @@
 Imports System.IO
 
 ''' <summary>
-''' Makes a fresh folder the working directory, where the program keeps data_storage.sqlite3, and
-''' puts the old one back afterwards.
+''' Runs the program in its own folder, as the start command does: the tests' output folder, where
+''' test.sh puts xunit.console, so Application.StartupPath and the working folder are one. Each
+''' test starts there without data_storage.sqlite3 and the XML files the screens write for the
+''' reports, and leaves none behind.
 ''' </summary>
-Public Class TempFolder
+Public Class ProgramFolder
     Implements IDisposable
 
     Private ReadOnly lama As String = Directory.GetCurrentDirectory()
-    Public ReadOnly Path As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalmetix-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Path As String = Application.StartupPath
 
     Public Sub New()
-        Directory.CreateDirectory(Path)
         Directory.SetCurrentDirectory(Path)
+        Bersihkan()
+    End Sub
+
+    Private Sub Bersihkan()
+        For Each pola In {"data_storage.sqlite3", "dp.*", "ds_*.*", "lapBiayaProduksi.*"}
+            For Each berkas In Directory.GetFiles(Path, pola)
+                File.Delete(berkas)
+            Next
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -28,8 +38,11 @@ Public Class TempFolder
             field.SetValue(forms, Nothing)
         Next
         If DalmeTix._0.mConnection.conn IsNot Nothing Then DalmeTix._0.mConnection.conn.Close()
-        Directory.SetCurrentDirectory(lama)
         Data.SQLite.SQLiteConnection.ClearAllPools()
-        Directory.Delete(Path, True)
+        Bersihkan()
+        Directory.SetCurrentDirectory(lama)
+        Dim kegagalan = Gagal
+        Gagal = Nothing
+        If kegagalan IsNot Nothing Then Throw New Exception("A step inside a dialog failed", kegagalan)
     End Sub
 End Class
