@@ -10,7 +10,7 @@ out=tests/DalmeTix0.Tests/bin/Debug/net48
 cp -n ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out"/
 rm -f "$out/results.xml"
 set +e
-(cd "$out" && MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono xunit.console.exe DalmeTix0.Tests.dll ${XARGS:-} -noshadow -parallel none -xml results.xml)
+(cd "$out" && LANG=id_ID.UTF-8 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x800x24" mono xunit.console.exe DalmeTix0.Tests.dll ${XARGS:-} -noshadow -parallel none -xml results.xml)
 code=$?
 set -e
 python3 - "$out/results.xml" <<'PY'

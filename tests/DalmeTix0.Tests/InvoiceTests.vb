@@ -31,14 +31,14 @@ Public Class InvoiceTests
                                          Next
                                          layar.delivery_cost.Text = "25000"
                                          layar.discountTxt.Text = "60000"
-                                         Assert.Equal({"Dewasa | 1 | L | 50,000 | 12 | 600,000", "Anak | 2 | M | 40,000 | 24 | 960,000"}, Rows(layar.lv, 2))
-                                         Assert.Equal("1,525,000 1,375,000", layar.grand_totalTxt.Text & " " & layar.balanceTxt.Text)
+                                         Assert.Equal({"Dewasa | 1 | L | 50.000 | 12 | 600.000", "Anak | 2 | M | 40.000 | 24 | 960.000"}, Rows(layar.lv, 2))
+                                         Assert.Equal("1.525.000 1.375.000", layar.grand_totalTxt.Text & " " & layar.balanceTxt.Text)
                                          layar.savebtn.PerformClick()
                                      End Sub)
             daftar.TambahToolStripMenuItem.PerformClick()
             WaitForLoad(utama)
             Assert.Equal({"Purchase Order merupakan bidang yang wajib dipilih", "Data berhasil disimpan"}, boxes.Texts)
-            Assert.Equal({"1 | 1 | Budi | 1,560,000 | 25,000 | 60,000 | 1,525,000"}, Rows(daftar.lv))
+            Assert.Equal({"1 | 1 | Budi | 1.560.000 | 25.000 | 60.000 | 1.525.000"}, Rows(daftar.lv))
             Assert.Equal("1375000|Belum Lunas", Sql("SELECT total || '|' || status FROM accounts_receivables WHERE invoice_id = 1"))
             utama.Close()
         End Using
@@ -52,7 +52,7 @@ Public Class InvoiceTests
             Dim daftar = InvoiceList(utama)
             OnDialog(Of add_invoice)(Sub(layar)
                                          WaitFor(Function() Not layar.Timer1.Enabled)
-                                         Assert.Equal("1,525,000", layar.grand_totalTxt.Text)
+                                         Assert.Equal("1.525.000", layar.grand_totalTxt.Text)
                                          layar.delivery_cost.Text = "35000"
                                          layar.savebtn.PerformClick()
                                      End Sub)
@@ -78,7 +78,7 @@ Public Class InvoiceTests
                                         End Sub)
             daftar.CetakToolStripMenuItem.PerformClick()
             For Each nilai In {"customer: Budi", "Jl. Merdeka 1", "Bandung, Jawa Barat", "model: : Kaos", "order_date: : 05-03-2026", "finish_date: : 20-03-2026",
-                               "total: 1,560,000", "ongkir: 25,000", "diskon: 60,000", "grand_total: 1,525,000", "dp: 150,000", "sisa: 1,375,000",
+                               "total: 1.560.000", "ongkir: 25.000", "diskon: 60.000", "grand_total: 1.525.000", "dp: 150.000", "sisa: 1.375.000",
                                "terbilang: Satu Juta Tiga Ratus Tujuh Puluh Lima Ribu Rupiah", "Dewasa | L | 12 | 50000 | 600000", "Anak | M | 24 | 40000 | 960000"}
                 Assert.Contains(nilai, laporan)
             Next
@@ -101,7 +101,7 @@ Public Class InvoiceTests
                                      End Sub)
             daftar.TambahToolStripMenuItem.PerformClick()
             Assert.Equal({"Pilih Purchase Order / PO terlebih dahulu!", "Data berhasil disimpan"}, boxes.Texts)
-            Assert.Equal({"1 | 1 | 1 | Budi | 1,525,000 | 0 | 1,525,000 | Belum Lunas"}, Rows(daftar.lv))
+            Assert.Equal({"1 | 1 | 1 | Budi | 1.525.000 | 0 | 1.525.000 | Belum Lunas"}, Rows(daftar.lv))
             utama.Close()
         End Using
     End Sub
@@ -122,10 +122,10 @@ Public Class InvoiceTests
                                              End Sub)
                 daftar.TerimaPiutangToolStripMenuItem.PerformClick()
                 WaitForLoad(utama)
-                If bayar = "1000000" Then Assert.Equal({"1 | 1 | 1 | Budi | 1,375,000 | 1,000,000 | 375,000 | Belum Lunas"}, Rows(daftar.lv))
+                If bayar = "1000000" Then Assert.Equal({"1 | 1 | 1 | Budi | 1.375.000 | 1.000.000 | 375.000 | Belum Lunas"}, Rows(daftar.lv))
             Next
             Assert.Equal({"Data belum lengkap", "Data berhasil disimpan", "Data berhasil disimpan"}, boxes.Texts)
-            Assert.Equal({"1 | 1 | 1 | Budi | 1,375,000 | 1,375,000 | 0 | Lunas"}, Rows(daftar.lv))
+            Assert.Equal({"1 | 1 | 1 | Budi | 1.375.000 | 1.375.000 | 0 | Lunas"}, Rows(daftar.lv))
             daftar.lv.Items(0).Selected = True
             Dim rincian As IEnumerable(Of String) = Nothing
             OnDialog(Of detail_receivpiutang)(Sub(layar)
@@ -133,7 +133,7 @@ Public Class InvoiceTests
                                                   layar.Close()
                                               End Sub)
             daftar.DetailToolStripMenuItem.PerformClick()
-            Assert.Equal({"1,000,000 | Kas Besar | ", "375,000 | Kas Besar | "}, rincian)
+            Assert.Equal({"1.000.000 | Kas Besar | ", "375.000 | Kas Besar | "}, rincian)
             utama.Close()
         End Using
     End Sub

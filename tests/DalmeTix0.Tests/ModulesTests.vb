@@ -4,13 +4,13 @@ Imports DalmeTix._0
 Public Class ModulesTests
     <Fact>
     Public Sub Terbilang_SaysAmountsInIndonesian()
-        Assert.Equal("satu juta lima ratus ribu", Terbilang("1,500,000"))
+        Assert.Equal("satu juta lima ratus ribu", Terbilang("1.500.000"))
         Assert.Equal("sebelas", Terbilang("11"))
-        Assert.Equal("dua belas ribu seratus sepuluh", Terbilang("12,110"))
-        Assert.Equal("seribu sembilan ratus sembilan puluh sembilan", Terbilang("1,999"))
-        Assert.Equal("dua miliar tiga juta", Terbilang("2,003,000,000"))
+        Assert.Equal("dua belas ribu seratus sepuluh", Terbilang("12.110"))
+        Assert.Equal("seribu sembilan ratus sembilan puluh sembilan", Terbilang("1.999"))
+        Assert.Equal("dua miliar tiga juta", Terbilang("2.003.000.000"))
         Assert.Equal("nol", Terbilang("0"))
-        Assert.Equal("minus lima ribu", Terbilang("-5,000"))
+        Assert.Equal("minus lima ribu", Terbilang("-5.000"))
     End Sub
 
     <Fact>

@@ -31,7 +31,7 @@ Public Class PurchaseOrderTests
             Next
             layar.dpTxt.Text = "150000"
             Assert.Equal("36", layar.gtotalTxt.Text)
-            Assert.Equal("150,000", layar.dpTxt.Text)
+            Assert.Equal("150.000", layar.dpTxt.Text)
             layar.savebtn.PerformClick()
             Assert.Equal("Data berhasil disimpan", boxes.Texts.Last())
             Assert.Equal("Hitam|150000|Proses", Sql("SELECT fabric_color || '|' || dp || '|' || status FROM purchase_orders"))

@@ -90,7 +90,7 @@ Public Module Steps
         Sql("INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (1, 1, 1, 1, 12), (2, 1, 2, 2, 24)")
     End Sub
 
-    ''' <summary>Order 1 priced at 50,000 and 40,000 a piece, with its invoice (delivery 25,000, discount 60,000) and, unless told not to, its receivable of 1,375,000.</summary>
+    ''' <summary>Order 1 priced at 50.000 and 40.000 a piece, with its invoice (delivery 25.000, discount 60.000) and, unless told not to, its receivable of 1.375.000.</summary>
     Public Sub SeedInvoice(Optional ByVal piutang As Boolean = True)
         SeedOrder()
         Sql("UPDATE po_items SET price = @p0, total_price = @p0 * qty WHERE id = 1", 50000)
