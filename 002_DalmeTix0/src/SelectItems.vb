@@ -13,17 +13,19 @@ Public Class SelectItems
             If id = dt.Rows(i)("id") Then
                 ' Only the values "add_stores" and "add_used_items" fill a combo box; any other
                 ' value, including the default "-", fills nothing, though the dialog still closes.
+                ' The screen that asked is Main's active MDI child: Main, Stores and used_item_lists
+                ' open new add_stores and add_used_items forms, not the default instances.
                 If idTxt.Text = "add_stores" Then
-                    add_stores.itemsCmb.Items.Clear()
+                    CType(Main.ActiveMdiChild, add_stores).itemsCmb.Items.Clear()
                     ' The combo is cleared first so it holds just the picked item, shown by name
                     ' and carrying the id as Value.
-                    add_stores.itemsCmb.Items.Add(New DictionaryEntry With {.Key = dt.Rows(i)("name"), .Value = dt.Rows(i)("id")})
-                    add_stores.itemsCmb.SelectedIndex = 0
+                    CType(Main.ActiveMdiChild, add_stores).itemsCmb.Items.Add(New DictionaryEntry With {.Key = dt.Rows(i)("name"), .Value = dt.Rows(i)("id")})
+                    CType(Main.ActiveMdiChild, add_stores).itemsCmb.SelectedIndex = 0
                 End If
                 If idTxt.Text = "add_used_items" Then
-                    add_used_items.itemsCmb.Items.Clear()
-                    add_used_items.itemsCmb.Items.Add(New DictionaryEntry With {.Key = dt.Rows(i)("name"), .Value = dt.Rows(i)("id")})
-                    add_used_items.itemsCmb.SelectedIndex = 0
+                    CType(Main.ActiveMdiChild, add_used_items).itemsCmb.Items.Clear()
+                    CType(Main.ActiveMdiChild, add_used_items).itemsCmb.Items.Add(New DictionaryEntry With {.Key = dt.Rows(i)("name"), .Value = dt.Rows(i)("id")})
+                    CType(Main.ActiveMdiChild, add_used_items).itemsCmb.SelectedIndex = 0
                 End If
             End If
         Next

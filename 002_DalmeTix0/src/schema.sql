@@ -1,5 +1,6 @@
 -- The tables and columns that the program's SQL names. Connect() runs this file when
--- data_storage.sqlite3 does not exist yet. Dates are kept as yyyy-MM-dd text.
+-- data_storage.sqlite3 does not exist yet. Dates are kept as yyyy-MM-dd text, and quantities of
+-- materials as the en-US text ("2.50") that the screens write and parse back.
 CREATE TABLE settings (id TEXT PRIMARY KEY, bussiness_name TEXT, city TEXT, province TEXT, telephone TEXT, address TEXT, logo BLOB);
 -- The logo starts as a blank 1x1 picture: Pengaturan reads it as an image when it opens.
 INSERT INTO settings (id, bussiness_name, city, province, telephone, address, logo) VALUES ('settings_id', 'DalmeTix', '', '', '', '',
@@ -29,11 +30,11 @@ CREATE TABLE receive_receivables (id INTEGER PRIMARY KEY AUTOINCREMENT, accrecei
 CREATE TABLE cost_types (id INTEGER PRIMARY KEY AUTOINCREMENT, cost_name TEXT);
 CREATE TABLE production_costs (id INTEGER PRIMARY KEY AUTOINCREMENT, date TEXT, po_id INTEGER, total NUMERIC);
 CREATE TABLE production_cost_lists (id INTEGER PRIMARY KEY AUTOINCREMENT, date TEXT, po_id INTEGER, pc_id INTEGER, ct_id INTEGER, qty NUMERIC, total NUMERIC, grand_total NUMERIC);
-CREATE TABLE used_items (id INTEGER PRIMARY KEY AUTOINCREMENT, po_id INTEGER, date TEXT, total NUMERIC, description TEXT);
-CREATE TABLE used_item_lists (id INTEGER PRIMARY KEY AUTOINCREMENT, ui_id INTEGER, item_id INTEGER, total NUMERIC);
+CREATE TABLE used_items (id INTEGER PRIMARY KEY AUTOINCREMENT, po_id INTEGER, date TEXT, total TEXT, description TEXT);
+CREATE TABLE used_item_lists (id INTEGER PRIMARY KEY AUTOINCREMENT, ui_id INTEGER, item_id INTEGER, total TEXT);
 CREATE TABLE costs (id INTEGER PRIMARY KEY AUTOINCREMENT, date TEXT, description TEXT, total NUMERIC, cash_id INTEGER);
 CREATE TABLE capitals (id INTEGER PRIMARY KEY AUTOINCREMENT, date TEXT, total NUMERIC, cash_id INTEGER);
 CREATE TABLE switch_cashs (id INTEGER PRIMARY KEY AUTOINCREMENT, date TEXT, from_cash_id INTEGER, total NUMERIC, to_cash_id INTEGER);
 CREATE TABLE stores (id INTEGER PRIMARY KEY, date TEXT, inv_no TEXT, supplier_id INTEGER, price NUMERIC, discount NUMERIC, total_price NUMERIC, cash_id INTEGER);
-CREATE TABLE store_items (id INTEGER PRIMARY KEY, store_id INTEGER, item_id INTEGER, price NUMERIC, quantity NUMERIC, total_price NUMERIC);
-CREATE TABLE first_stocks (id INTEGER PRIMARY KEY AUTOINCREMENT, mys TEXT, total NUMERIC, item_id INTEGER);
+CREATE TABLE store_items (id INTEGER PRIMARY KEY, store_id INTEGER, item_id INTEGER, price NUMERIC, quantity TEXT, total_price NUMERIC);
+CREATE TABLE first_stocks (id INTEGER PRIMARY KEY AUTOINCREMENT, mys TEXT, total TEXT, item_id INTEGER);

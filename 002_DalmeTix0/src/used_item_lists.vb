@@ -12,6 +12,10 @@ Public Class used_item_lists
             Connect()
             cmd = New SQLiteCommand("SELECT used_items.*, customers.name FROM used_items INNER JOIN purchase_orders ON used_items.po_id = purchase_orders.id INNER JOIN customers ON purchase_orders.customer_id = customers.id ORDER BY used_items.id DESC", conn)
             IsiList(lv, cmd, "id", "date", "po_id", "name", "description", "total")
+            ' Totals are kept as en-US text; they are shown as add_used_items shows them.
+            For Each baris As ListViewItem In lv.Items
+                baris.SubItems(6).Text = Decimal.Parse(baris.SubItems(6).Text, Globalization.CultureInfo.GetCultureInfo("en-US")).ToString("N", Globalization.CultureInfo.GetCultureInfo("id-ID"))
+            Next
             conn.Close()
         Catch ex As Exception
             notif("error", ex.Message)

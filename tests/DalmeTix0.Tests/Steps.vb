@@ -99,6 +99,21 @@ Public Module Steps
         If piutang Then Sql("INSERT INTO accounts_receivables (po_id, invoice_id, total) VALUES (1, 1, @p0)", 1375000)
     End Sub
 
+    ''' <summary>Order 1 with a production cost dated today: Jahit 2.000 for each of its 36 pieces and Ongkir 50.000.</summary>
+    Public Sub SeedProductionCost()
+        SeedOrder()
+        Dim hari = Date.Today.ToString("yyyy-MM-dd")
+        Sql("INSERT INTO cost_types (cost_name) VALUES (@p0), (@p1)", "Jahit", "Ongkir")
+        Sql("INSERT INTO production_costs (date, po_id, total) VALUES ('2026-03-05', 1, 122000)")
+        Sql("INSERT INTO production_cost_lists (date, po_id, pc_id, ct_id, qty, total, grand_total) VALUES (@p0, 1, 1, 1, 36, 2000, 72000), (@p0, 1, 1, 2, 1, 50000, 50000)", hari)
+    End Sub
+
+    ''' <summary>Two items with their units: Benang (Gulung) and Kain (Meter).</summary>
+    Public Sub SeedItems()
+        Sql("INSERT INTO units (name) VALUES (@p0), (@p1)", "Meter", "Gulung")
+        Sql("INSERT INTO items (name, unit_id) VALUES (@p0, 1), (@p1, 2)", "Kain", "Benang")
+    End Sub
+
     ''' <summary>Saves the business profile in Pengaturan, which writes dp.xml for the reports.</summary>
     Public Sub SaveBusinessProfile()
         Dim pengaturan As New Settings()
