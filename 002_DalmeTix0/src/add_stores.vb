@@ -295,6 +295,9 @@ Public Class add_stores
                     ' The button text is the mode switch. "Simpan" inserts, and any other text
                     ' takes the update path.
                     If savebtn.Text = "Simpan" Then
+                        ' The id is drawn as the purchase is saved: the one clear() shows is the id
+                        ' of the purchase saved last.
+                        idTxt.Text = Format(Now(), "ddMMyyyy") & Format(Now(), "hhmmss")
                         Connect()
                         Dim qS As String = "INSERT INTO stores(id,date,inv_no,supplier_id,price,discount,total_price,cash_id)values(@id,@date,@inv_no,@supplier_id,@price,@discount,@total_price,@cash_id)"
                         cmd = New SQLiteCommand(qS, conn)

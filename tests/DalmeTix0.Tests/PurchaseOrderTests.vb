@@ -11,7 +11,7 @@ Public Class PurchaseOrderTests
     End Function
 
     <Fact>
-    Public Sub AddPo_SavesTheOrderWithItsItemsAndRefusesAnIncompleteOne()
+    Public Sub AddPo_SavesOrdersWithTheirItemsAndRefusesAnIncompleteOne()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrderLists()
             Dim utama = SignIn()
@@ -20,23 +20,30 @@ Public Class PurchaseOrderTests
             WaitForLoad(utama)
             layar.savebtn.PerformClick()
             Assert.Equal({"Data Belum Lengkap"}, boxes.Texts)
-            layar.colorTxt.Text = "Hitam"
-            layar.materialTxt.Text = "Cotton 30s"
-            layar.cut_patternTxt.Text = "Reguler"
-            For Each baris In {(0, 0, "12"), (1, 1, "24")}
-                layar.ordersTypeCmb.SelectedIndex = baris.Item1
-                layar.sizeCmb.SelectedIndex = baris.Item2
-                layar.qtyTxt.Text = baris.Item3
-                layar.addbtn.PerformClick()
+            For Each warna In {"Hitam", "Putih"}
+                ' A second order is entered in the same screen after the first is saved and cleared.
+                If warna = "Putih" Then
+                    WaitFor(Function() layar.lv.Items.Count = 0)
+                    Threading.Thread.Sleep(2100)
+                End If
+                layar.colorTxt.Text = warna
+                layar.materialTxt.Text = "Cotton 30s"
+                layar.cut_patternTxt.Text = "Reguler"
+                For Each baris In {(0, 0, "12"), (1, 1, "24")}
+                    layar.ordersTypeCmb.SelectedIndex = baris.Item1
+                    layar.sizeCmb.SelectedIndex = baris.Item2
+                    layar.qtyTxt.Text = baris.Item3
+                    layar.addbtn.PerformClick()
+                Next
+                layar.dpTxt.Text = "150000"
+                Assert.Equal("36", layar.gtotalTxt.Text)
+                Assert.Equal("150.000", layar.dpTxt.Text)
+                layar.savebtn.PerformClick()
             Next
-            layar.dpTxt.Text = "150000"
-            Assert.Equal("36", layar.gtotalTxt.Text)
-            Assert.Equal("150.000", layar.dpTxt.Text)
-            layar.savebtn.PerformClick()
-            Assert.Equal("Data berhasil disimpan", boxes.Texts.Last())
-            Assert.Equal("Hitam|150000|Proses", Sql("SELECT fabric_color || '|' || dp || '|' || status FROM purchase_orders"))
-            Assert.Equal("Anak L 12, Dewasa M 24", Sql("SELECT group_concat(order_type || ' ' || size || ' ' || qty, ', ') FROM (SELECT * FROM po_items" &
-                " JOIN order_types ON order_types.id = order_type_id JOIN sizes ON sizes.id = size_id ORDER BY order_type)"))
+            Assert.Equal({"Data Belum Lengkap", "Data berhasil disimpan", "Data berhasil disimpan"}, boxes.Texts)
+            Assert.Equal("Hitam 150000 Proses, Putih 150000 Proses", Sql("SELECT group_concat(fabric_color || ' ' || dp || ' ' || status, ', ') FROM purchase_orders"))
+            Assert.Equal("Hitam Anak L 12, Hitam Dewasa M 24, Putih Anak L 12, Putih Dewasa M 24", Sql("SELECT group_concat(fabric_color || ' ' || order_type || ' ' || size || ' ' || qty, ', ') FROM (SELECT * FROM po_items" &
+                " JOIN purchase_orders ON purchase_orders.id = po_id JOIN order_types ON order_types.id = order_type_id JOIN sizes ON sizes.id = size_id ORDER BY fabric_color, order_type)"))
             utama.Close()
         End Using
     End Sub
