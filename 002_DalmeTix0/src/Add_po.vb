@@ -594,6 +594,10 @@ Public Class Add_po
 
                     notif("warning", "Data Belum Lengkap")
                 Else
+                    ' The id is drawn as the order is saved. clear() draws it within a second of
+                    ' the order saved before, whose id or item ids (id + row) it may repeat.
+                    idTxt.Text = Format(Now(), "yyyyddMM") & Format(Now(), "hhmmss")
+                    panel.Text = "ID : " & idTxt.Text
                     Connect()
 
                     ' Whatever the picture box shows is re-encoded as JPEG, so a PO saved without

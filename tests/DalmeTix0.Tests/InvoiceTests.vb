@@ -71,12 +71,7 @@ Public Class InvoiceTests
             SaveBusinessProfile()
             Dim utama = SignIn()
             Dim daftar = InvoiceList(utama)
-            Dim laporan As String = Nothing
-            OnDialog(Of print_invoices)(Sub(layar)
-                                            laporan = layar.ReportViewer1.RenderedText
-                                            layar.Close()
-                                        End Sub)
-            daftar.CetakToolStripMenuItem.PerformClick()
+            Dim laporan = Shown(Of print_invoices, String)(Function(layar) layar.ReportViewer1.RenderedText, AddressOf daftar.CetakToolStripMenuItem.PerformClick)
             For Each nilai In {"customer: Budi", "Jl. Merdeka 1", "Bandung, Jawa Barat", "model: : Kaos", "order_date: : 05-03-2026", "finish_date: : 20-03-2026",
                                "total: 1.560.000", "ongkir: 25.000", "diskon: 60.000", "grand_total: 1.525.000", "dp: 150.000", "sisa: 1.375.000",
                                "terbilang: Satu Juta Tiga Ratus Tujuh Puluh Lima Ribu Rupiah", "Dewasa | L | 12 | 50000 | 600000", "Anak | M | 24 | 40000 | 960000"}
@@ -127,12 +122,7 @@ Public Class InvoiceTests
             Assert.Equal({"Data belum lengkap", "Data berhasil disimpan", "Data berhasil disimpan"}, boxes.Texts)
             Assert.Equal({"1 | 1 | 1 | Budi | 1.375.000 | 1.375.000 | 0 | Lunas"}, Rows(daftar.lv))
             daftar.lv.Items(0).Selected = True
-            Dim rincian As IEnumerable(Of String) = Nothing
-            OnDialog(Of detail_receivpiutang)(Sub(layar)
-                                                  rincian = Rows(layar.lv, 3)
-                                                  layar.Close()
-                                              End Sub)
-            daftar.DetailToolStripMenuItem.PerformClick()
+            Dim rincian = Shown(Of detail_receivpiutang, IEnumerable(Of String))(Function(layar) Rows(layar.lv, 3), AddressOf daftar.DetailToolStripMenuItem.PerformClick)
             Assert.Equal({"1.000.000 | Kas Besar | ", "375.000 | Kas Besar | "}, rincian)
             utama.Close()
         End Using

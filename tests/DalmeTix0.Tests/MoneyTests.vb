@@ -135,12 +135,7 @@ Public Class MoneyTests
             Dim daftar = utama.MdiChildren.OfType(Of Stores)().Single()
             Assert.Equal({"N-01 | Toko Kain | 81.250 | 1.250 | 80.000 | Kas Besar", "N-02 | Toko Kain | 81.250 | 1.250 | 80.000 | Kas Besar"}, Rows(daftar.lv, 3).OrderBy(Function(r) r))
             daftar.lv.Items(0).Selected = True
-            Dim rincian As IEnumerable(Of String) = Nothing
-            OnDialog(Of Store_items)(Sub(barang)
-                                         rincian = Rows(barang.lv, 0)
-                                         barang.Close()
-                                     End Sub)
-            daftar.DaftarItemToolStripMenuItem.PerformClick()
+            Dim rincian = Shown(Of Store_items, IEnumerable(Of String))(Function(barang) Rows(barang.lv, 0), AddressOf daftar.DaftarItemToolStripMenuItem.PerformClick)
             Assert.Equal({"1 | Kain | 12.500 | 2,50 | 31.250", "2 | Benang | 5.000 | 10,00 | 50.000"}, rincian)
             utama.Close()
         End Using
@@ -177,12 +172,7 @@ Public Class MoneyTests
             Dim layar = utama.MdiChildren.OfType(Of labarugi)().Single()
             layar.monthCmb.SelectedIndex = 2
             layar.tahun.Value = 2026
-            Dim laporan As String = Nothing
-            OnDialog(Of print_labarugi)(Sub(cetak)
-                                            laporan = cetak.ReportViewer1.RenderedText
-                                            cetak.Close()
-                                        End Sub)
-            layar.printbtn.PerformClick()
+            Dim laporan = Shown(Of print_labarugi, String)(Function(cetak) cetak.ReportViewer1.RenderedText, AddressOf layar.printbtn.PerformClick)
             For Each nilai In {"Labarugi - Maret 2026", "month: Maret 2026", "omset: Rp 1.525.000", "hpp: Rp 122.000", "cost: Rp 350.000", "total_beban: Rp 472.000", "laba: Rp 1.053.000", "DalmeTix | Bandung"}
                 Assert.Contains(nilai, laporan)
             Next

@@ -58,6 +58,17 @@ Public Module Steps
         timer.Start()
     End Sub
 
+    ''' <summary>What the dialog of type T shows, read when the click opens it; then it is closed.</summary>
+    Public Function Shown(Of T As Form, R)(ByVal baca As Func(Of T, R), ByVal klik As Action) As R
+        Dim hasil As R = Nothing
+        OnDialog(Of T)(Sub(layar)
+                           hasil = baca(layar)
+                           layar.Close()
+                       End Sub)
+        klik()
+        Return hasil
+    End Function
+
     ''' <summary>Opens Main and signs in as admin through its login screen.</summary>
     Public Function SignIn() As Main
         Dim utama = Global.DalmeTix._0.My.MyProject.Forms.Main
