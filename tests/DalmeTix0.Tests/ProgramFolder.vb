@@ -12,15 +12,19 @@ Public Class ProgramFolder
     Private ReadOnly lama As String = Directory.GetCurrentDirectory()
     Public ReadOnly Path As String = Application.StartupPath
 
+    Private Declare Function unlink Lib "libc" (ByVal nama As String) As Integer
+
     Public Sub New()
         Directory.SetCurrentDirectory(Path)
         Bersihkan()
     End Sub
 
     Private Sub Bersihkan()
-        For Each pola In {"data_storage.sqlite3", "dp.*", "ds_*.*", "lapBiayaProduksi.*"}
+        For Each pola In {"data_storage.sqlite3", "dp.*", "ds_*.*", "lapBiayaProduksi.*", "*.bak"}
             For Each berkas In Directory.GetFiles(Path, pola)
-                File.Delete(berkas)
+                ' unlink takes the name as it is; the backup's name holds a backslash, which
+                ' MONO_IOMAP would turn into a folder.
+                unlink(berkas)
             Next
         Next
     End Sub
