@@ -10,36 +10,42 @@ Public Class InvoiceTests
     End Function
 
     <Fact>
-    Public Sub AddInvoice_PricesTheItemsAndSavesTheInvoiceWithItsReceivable()
+    Public Sub AddInvoice_PricesTheItemsAndSavesInvoicesWithTheirReceivables()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
+            ' A second order like the first, so two invoices are made one after the other.
+            Sql("CREATE TEMP TABLE kedua AS SELECT * FROM purchase_orders; UPDATE kedua SET id = 2; INSERT INTO purchase_orders SELECT * FROM kedua;" &
+                " INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (3, 2, 1, 1, 12), (4, 2, 2, 2, 24)")
             Dim utama = SignIn()
             Dim daftar = InvoiceList(utama)
-            OnDialog(Of add_invoice)(Sub(layar)
-                                         WaitFor(Function() Not layar.Timer1.Enabled)
-                                         layar.savebtn.PerformClick()
-                                         layar.poCmb.SelectedIndex = 0
-                                         For Each baris In {(0, "50000"), (1, "40000")}
-                                             For Each item As ListViewItem In layar.lv.Items
-                                                 item.Selected = item.Index = baris.Item1
+            For Each urutan In {1, 2}
+                OnDialog(Of add_invoice)(Sub(layar)
+                                             WaitFor(Function() Not layar.Timer1.Enabled)
+                                             layar.savebtn.PerformClick()
+                                             layar.poCmb.SelectedIndex = 0
+                                             For Each baris In {(0, "50000"), (1, "40000")}
+                                                 For Each item As ListViewItem In layar.lv.Items
+                                                     item.Selected = item.Index = baris.Item1
+                                                 Next
+                                                 OnDialog(Of SetPrice)(Sub(harga)
+                                                                           harga.priceTxt.Text = baris.Item2
+                                                                           Raise(harga.priceTxt, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                                                                       End Sub)
+                                                 Raise(layar.lv, "OnDoubleClick", EventArgs.Empty)
                                              Next
-                                             OnDialog(Of SetPrice)(Sub(harga)
-                                                                       harga.priceTxt.Text = baris.Item2
-                                                                       Raise(harga.priceTxt, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
-                                                                   End Sub)
-                                             Raise(layar.lv, "OnDoubleClick", EventArgs.Empty)
-                                         Next
-                                         layar.delivery_cost.Text = "25000"
-                                         layar.discountTxt.Text = "60000"
-                                         Assert.Equal({"Dewasa | 1 | L | 50.000 | 12 | 600.000", "Anak | 2 | M | 40.000 | 24 | 960.000"}, Rows(layar.lv, 2))
-                                         Assert.Equal("1.525.000 1.375.000", layar.grand_totalTxt.Text & " " & layar.balanceTxt.Text)
-                                         layar.savebtn.PerformClick()
-                                     End Sub)
-            daftar.TambahToolStripMenuItem.PerformClick()
-            WaitForLoad(utama)
-            Assert.Equal({"Purchase Order merupakan bidang yang wajib dipilih", "Data berhasil disimpan"}, boxes.Texts)
-            Assert.Equal({"1 | 1 | Budi | 1.560.000 | 25.000 | 60.000 | 1.525.000"}, Rows(daftar.lv))
-            Assert.Equal("1375000|Belum Lunas", Sql("SELECT total || '|' || status FROM accounts_receivables WHERE invoice_id = 1"))
+                                             layar.delivery_cost.Text = "25000"
+                                             layar.discountTxt.Text = "60000"
+                                             Assert.Equal({"Dewasa | 1 | L | 50.000 | 12 | 600.000", "Anak | 2 | M | 40.000 | 24 | 960.000"}, Rows(layar.lv, 2))
+                                             Assert.Equal("1.525.000 1.375.000", layar.grand_totalTxt.Text & " " & layar.balanceTxt.Text)
+                                             layar.savebtn.PerformClick()
+                                         End Sub)
+                daftar.TambahToolStripMenuItem.PerformClick()
+                WaitForLoad(utama)
+            Next
+            Assert.Equal({"Purchase Order merupakan bidang yang wajib dipilih", "Data berhasil disimpan"}, boxes.Texts.Distinct())
+            Assert.Equal(4, boxes.Texts.Count)
+            Assert.Equal({"2 | 2 | Budi | 1.560.000 | 25.000 | 60.000 | 1.525.000", "1 | 1 | Budi | 1.560.000 | 25.000 | 60.000 | 1.525.000"}, Rows(daftar.lv))
+            Assert.Equal("1 1375000 Belum Lunas, 2 1375000 Belum Lunas", Sql("SELECT group_concat(po_id || ' ' || total || ' ' || status, ', ') FROM accounts_receivables"))
             utama.Close()
         End Using
     End Sub

@@ -142,6 +142,38 @@ Public Class MoneyTests
     End Sub
 
     <Fact>
+    Public Sub Stores_EditsAndDeletesAPurchase()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
+            SeedItems()
+            Sql("INSERT INTO suppliers (name) VALUES (@p0)", "Toko Kain")
+            Sql("INSERT INTO cashs (name) VALUES (@p0)", "Kas Besar")
+            Sql("INSERT INTO stores (id, date, inv_no, supplier_id, price, discount, total_price, cash_id) VALUES (1, '2026-03-11', 'N-01', 1, 81250, 1250, 80000, 1)")
+            Sql("INSERT INTO store_items (id, store_id, item_id, price, quantity, total_price) VALUES (1, 1, 1, 12500, '2.50', 31250), (2, 1, 2, 5000, '10.00', 50000)")
+            Dim utama = SignIn()
+            utama.ListPersediaanToolStripMenuItem.PerformClick()
+            Dim daftar = utama.MdiChildren.OfType(Of Stores)().Single()
+            daftar.lv.Items(0).Selected = True
+            daftar.UbahToolStripMenuItem.PerformClick()
+            Dim layar = utama.MdiChildren.OfType(Of add_stores)().Single()
+            WaitForLoad(utama)
+            Assert.Equal({"1 | Kain | 12.500 | 2,50 | 31.250", "2 | Benang | 5.000 | 10,00 | 50.000"}, Rows(layar.lv, 0))
+            layar.inv_noTxt.Text = "N-01A"
+            layar.lv.Items(1).Selected = True
+            layar.HapusToolStripMenuItem.PerformClick()
+            layar.savebtn.PerformClick()
+            Assert.Equal("N-01A 31250 30000 1", Sql("SELECT inv_no || ' ' || price || ' ' || total_price || ' ' || (SELECT COUNT(*) FROM store_items) FROM stores"))
+            utama.ListPersediaanToolStripMenuItem.PerformClick()
+            daftar = utama.MdiChildren.OfType(Of Stores)().Single()
+            daftar.lv.Items(0).Selected = True
+            daftar.HapusToolStripMenuItem.PerformClick()
+            WaitForLoad(utama)
+            Assert.Equal({"Data berhasil diubah", "Hapus dari daftar Persediaan?", "Data berhasil dihapus"}, boxes.Texts)
+            Assert.Empty(daftar.lv.Items)
+            utama.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Stocks_ShowsEachItemsStockFromPurchasesLessMaterialsUsed()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedItems()

@@ -98,4 +98,25 @@ Public Class PurchaseOrderTests
             cetak.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub PurchaseOrder_MovesAFinishedOrderToTheSecondListAndBack()
+        Using folder As New ProgramFolder(), boxes As New Dialogs()
+            SeedOrder()
+            Dim utama = SignIn()
+            Dim daftar = OrderList(utama)
+            daftar.SelesaiToolStripMenuItem.PerformClick()
+            WaitForLoad(utama)
+            Assert.Empty(daftar.lv.Items)
+            Assert.Equal("Selesai", daftar.lv2.Items(0).SubItems(24).Text)
+            daftar.tab.SelectedIndex = 1
+            daftar.lv2.Items(0).Selected = True
+            daftar.ToolStripMenuItem6.PerformClick()
+            WaitForLoad(utama)
+            Assert.Empty(daftar.lv2.Items)
+            Assert.Equal("Proses", daftar.lv.Items(0).SubItems(24).Text)
+            Assert.Equal({"Data berhasil diubah", "Data berhasil diubah"}, boxes.Texts)
+            utama.Close()
+        End Using
+    End Sub
 End Class
