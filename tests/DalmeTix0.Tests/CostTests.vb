@@ -2,9 +2,10 @@ Imports DalmeTix._0
 
 Public Class CostTests
     <Fact>
-    Public Sub AddProductionCosts_SavesCostLinesForAnOrder()
+    Public Sub AddProductionCosts_SavesCostLinesForEachOrder()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
+            SeedSecondOrder()
             Dim utama = SignIn()
             utama.BiayaProduksiToolStripMenuItem.PerformClick()
             Dim daftar = utama.MdiChildren.OfType(Of production_cost)().Single()
@@ -18,22 +19,25 @@ Public Class CostTests
                                                                           End Sub)
                                                   layar.listBtn.PerformClick()
                                                   layar.addbtn.PerformClick()
-                                                  layar.poCmb.SelectedIndex = 0
-                                                  Assert.Equal("36", layar.itemTxt.Text)
-                                                  For Each biaya In {(0, "2000"), (1, "50000")}
-                                                      layar.costCmb.SelectedIndex = biaya.Item1
-                                                      layar.costTxt.Text = biaya.Item2
-                                                      layar.addbtn.PerformClick()
+                                                  ' Both orders in turn, in the same dialog.
+                                                  For Each pesanan In {0, 1}
+                                                      layar.poCmb.SelectedIndex = pesanan
+                                                      Assert.Equal("36", layar.itemTxt.Text)
+                                                      For Each biaya In {(0, "2000"), (1, "50000")}
+                                                          layar.costCmb.SelectedIndex = biaya.Item1
+                                                          layar.costTxt.Text = biaya.Item2
+                                                          layar.addbtn.PerformClick()
+                                                      Next
+                                                      Assert.Equal({"Jahit | 36 | 2.000 | 72.000", "Ongkir | 1 | 50.000 | 50.000"}, Rows(layar.lv))
+                                                      Assert.Equal("122.000", layar.GtotalTxt.Text)
+                                                      layar.SaveBtn.PerformClick()
                                                   Next
-                                                  Assert.Equal({"Jahit | 36 | 2.000 | 72.000", "Ongkir | 1 | 50.000 | 50.000"}, Rows(layar.lv))
-                                                  Assert.Equal("122.000", layar.GtotalTxt.Text)
-                                                  layar.SaveBtn.PerformClick()
                                                   layar.Close()
                                               End Sub)
             daftar.TambahToolStripMenuItem.PerformClick()
-            Assert.Equal({"Data berhasil disimpan", "Data berhasil disimpan", "Data belum lengkap !", "Data berhasil disimpan"}, boxes.Texts)
-            Assert.Equal({"1 | 2026-03-05 | 1 | Budi | 122.000"}, Rows(daftar.lv))
-            Assert.Equal(2L, Sql("SELECT COUNT(*) FROM production_cost_lists WHERE pc_id = 1"))
+            Assert.Equal({"Data berhasil disimpan", "Data berhasil disimpan", "Data belum lengkap !", "Data berhasil disimpan", "Data berhasil disimpan"}, boxes.Texts)
+            Assert.Equal({"2 | 2026-03-05 | 2 | Budi | 122.000", "1 | 2026-03-05 | 1 | Budi | 122.000"}, Rows(daftar.lv).OrderByDescending(Function(r) r))
+            Assert.Equal("1 2, 2 2", Sql("SELECT group_concat(pc_id || ' ' || n, ', ') FROM (SELECT pc_id, COUNT(*) AS n FROM production_cost_lists GROUP BY pc_id)"))
             utama.Close()
         End Using
     End Sub
@@ -126,35 +130,37 @@ Public Class CostTests
     End Sub
 
     <Fact>
-    Public Sub Costs_AddsEditsAndDeletesAnotherCost()
+    Public Sub Costs_AddsEditsAndDeletesOtherCosts()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrderLists()
             Dim utama = SignIn()
             utama.BiayaLainLainToolStripMenuItem.PerformClick()
             Dim daftar = utama.MdiChildren.OfType(Of costs)().Single()
-            OnDialog(Of add_cost)(Sub(layar)
-                                      layar.savebtn.PerformClick()
-                                      layar.descTxt.Text = "Listrik"
-                                      layar.totalTxt.Text = "350000"
-                                      layar.savebtn.PerformClick()
-                                  End Sub)
-            daftar.TambahPenggunaToolStripMenuItem.PerformClick()
-            WaitForLoad(utama)
+            For Each biaya In {("Listrik", "350000"), ("Air", "90000")}
+                OnDialog(Of add_cost)(Sub(layar)
+                                          If biaya.Item1 = "Listrik" Then layar.savebtn.PerformClick()
+                                          layar.descTxt.Text = biaya.Item1
+                                          layar.totalTxt.Text = biaya.Item2
+                                          layar.savebtn.PerformClick()
+                                      End Sub)
+                daftar.TambahPenggunaToolStripMenuItem.PerformClick()
+                WaitForLoad(utama)
+            Next
             Dim hari = Date.Today.ToString("dd-MM-yyyy")
-            Assert.Equal({"1 | " & hari & " | Listrik | 350.000 | 1 | Kas Besar"}, Rows(daftar.lv))
-            daftar.lv.Items(0).Selected = True
+            Assert.Equal({"2 | " & hari & " | Air | 90.000 | 1 | Kas Besar", "1 | " & hari & " | Listrik | 350.000 | 1 | Kas Besar"}, Rows(daftar.lv))
+            daftar.lv.Items(1).Selected = True
             OnDialog(Of add_cost)(Sub(layar)
                                       layar.totalTxt.Text = "400000"
                                       layar.savebtn.PerformClick()
                                   End Sub)
             daftar.UbahToolStripMenuItem.PerformClick()
             WaitForLoad(utama)
-            Assert.Equal({"1 | " & hari & " | Listrik | 400.000 | 1 | Kas Besar"}, Rows(daftar.lv))
+            Assert.Equal("1 | " & hari & " | Listrik | 400.000 | 1 | Kas Besar", Rows(daftar.lv)(1))
             daftar.lv.Items(0).Selected = True
             daftar.HapusToolStripMenuItem.PerformClick()
             WaitForLoad(utama)
-            Assert.Equal({"Data belum lengkap", "Data berhasil disimpan", "Data berhasil diubah"}, boxes.Texts.Take(3))
-            Assert.Empty(daftar.lv.Items)
+            Assert.Equal({"Data belum lengkap", "Data berhasil disimpan", "Data berhasil disimpan", "Data berhasil diubah"}, boxes.Texts.Take(4))
+            Assert.Equal({"1 | " & hari & " | Listrik | 400.000 | 1 | Kas Besar"}, Rows(daftar.lv))
             utama.Close()
         End Using
     End Sub

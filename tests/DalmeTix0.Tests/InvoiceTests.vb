@@ -13,9 +13,7 @@ Public Class InvoiceTests
     Public Sub AddInvoice_PricesTheItemsAndSavesInvoicesWithTheirReceivables()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
-            ' A second order like the first, so two invoices are made one after the other.
-            Sql("CREATE TEMP TABLE kedua AS SELECT * FROM purchase_orders; UPDATE kedua SET id = 2; INSERT INTO purchase_orders SELECT * FROM kedua;" &
-                " INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (3, 2, 1, 1, 12), (4, 2, 2, 2, 24)")
+            SeedSecondOrder()
             Dim utama = SignIn()
             Dim daftar = InvoiceList(utama)
             For Each urutan In {1, 2}

@@ -85,25 +85,26 @@ Public Class ScreensTests
     End Sub
 
     <Fact>
-    Public Sub Customers_AddsEditsAndDeletesACustomer()
+    Public Sub Customers_AddsEditsAndDeletesCustomers()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             Dim utama = SignIn()
             utama.PelangganToolStripMenuItem.PerformClick()
             Dim layar = utama.MdiChildren.OfType(Of Customers)().Single()
             layar.savebtn.PerformClick()
-            layar.nameTxt.Text = "Budi"
-            layar.cityTxt.Text = "Bandung"
-            layar.savebtn.PerformClick()
+            For Each pelanggan In {("Budi", "Bandung"), ("Sari", "Bogor")}
+                layar.nameTxt.Text = pelanggan.Item1
+                layar.cityTxt.Text = pelanggan.Item2
+                layar.savebtn.PerformClick()
+            Next
             layar.lv.Items(0).Selected = True
             layar.UbahToolStripMenuItem.PerformClick()
             layar.cityTxt.Text = "Garut"
             layar.savebtn.PerformClick()
-            Assert.Equal("Garut", layar.lv.Items(0).SubItems(4).Text)
+            Assert.Equal({"Budi | Garut", "Sari | Bogor"}, layar.lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text & " | " & i.SubItems(4).Text))
             layar.lv.Items(0).Selected = True
             layar.HapusToolStripMenuItem.PerformClick()
-            Assert.Equal({"Data belum lengkap", "Data berhasil disimpan", "Data berhasil diubah", "Hapus Budi?", "Data berhasil dihapus"}, boxes.Texts)
-            Assert.Equal(0, layar.lv.Items.Count)
-            Assert.Equal(0L, Sql("SELECT COUNT(*) FROM customers"))
+            Assert.Equal({"Data belum lengkap", "Data berhasil disimpan", "Data berhasil disimpan", "Data berhasil diubah", "Hapus Budi?", "Data berhasil dihapus"}, boxes.Texts)
+            Assert.Equal("Sari", Sql("SELECT group_concat(name) FROM customers"))
             utama.Close()
         End Using
     End Sub

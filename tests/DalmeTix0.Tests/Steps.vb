@@ -101,6 +101,12 @@ Public Module Steps
         Sql("INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (1, 1, 1, 1, 12), (2, 1, 2, 2, 24)")
     End Sub
 
+    ''' <summary>Order 2, a copy of order 1 with its own two items.</summary>
+    Public Sub SeedSecondOrder()
+        Sql("CREATE TEMP TABLE kedua AS SELECT * FROM purchase_orders; UPDATE kedua SET id = 2; INSERT INTO purchase_orders SELECT * FROM kedua;" &
+            " INSERT INTO po_items (id, po_id, order_type_id, size_id, qty) VALUES (3, 2, 1, 1, 12), (4, 2, 2, 2, 24)")
+    End Sub
+
     ''' <summary>Order 1 priced at 50.000 and 40.000 a piece, with its invoice (delivery 25.000, discount 60.000) and, unless told not to, its receivable of 1.375.000.</summary>
     Public Sub SeedInvoice(Optional ByVal piutang As Boolean = True)
         SeedOrder()
