@@ -12,15 +12,16 @@ Module mConnection
     Public da As SQLiteDataAdapter
 
     ''' <summary>
-    ''' Opens conn, creating the database from schema.sql beside the program when the file does
-    ''' not exist yet.
+    ''' Opens conn unless it is open already, creating the database from schema.sql beside the
+    ''' program when the file does not exist yet.
     ''' </summary>
     Public Sub Connect()
-        Dim baru As Boolean = Not File.Exists("data_storage.sqlite3")
         ' With pooling, Close resets the statements of readers that a screen left open, so their
         ' read lock does not make later writes find the database locked.
         If conn Is Nothing Then conn = New SQLiteConnection("Data Source=data_storage.sqlite3; Version=3; Pooling=True;")
-        If conn.State <> ConnectionState.Open Then conn.Open()
+        If conn.State = ConnectionState.Open Then Exit Sub
+        Dim baru As Boolean = Not File.Exists("data_storage.sqlite3")
+        conn.Open()
         If baru Then
             Using buat As New SQLiteCommand(File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "schema.sql")), conn)
                 buat.ExecuteNonQuery()
