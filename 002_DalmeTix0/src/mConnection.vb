@@ -22,6 +22,12 @@ Module mConnection
         If conn.State = ConnectionState.Open Then Exit Sub
         Dim baru As Boolean = Not File.Exists("data_storage.sqlite3")
         conn.Open()
+        ' Lines and the rows of an order go with their parent (ON DELETE CASCADE in schema.sql).
+        ' System.Data.SQLite 2.0.4 sends "Foreign Keys=True" from a connection string to SQLite
+        ' only when it is False, so the pragma is set here.
+        Using kunci As New SQLiteCommand("PRAGMA foreign_keys = ON", conn)
+            kunci.ExecuteNonQuery()
+        End Using
         If baru Then
             Using buat As New SQLiteCommand(File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "schema.sql")), conn)
                 buat.ExecuteNonQuery()

@@ -241,8 +241,8 @@ Public Class piutang
     Private Sub hapusInv_Click(sender As Object, e As EventArgs) Handles hapusInv.Click
         Try
             Connect()
-            ' SubItems(1) is accounts_receivables.id; only that row is deleted here, and
-            ' receive_receivables rows are not touched.
+            ' SubItems(1) is accounts_receivables.id; its receive_receivables rows go with it
+            ' (ON DELETE CASCADE in schema.sql).
             Dim id = lv.SelectedItems(0).SubItems(1).Text
 
             If MessageBox.Show("Hapus dari daftar Piutang?", "Konfirmasi", MessageBoxButtons.YesNo) = DialogResult.Yes Then

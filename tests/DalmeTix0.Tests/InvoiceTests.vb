@@ -128,6 +128,9 @@ Public Class InvoiceTests
             daftar.lv.Items(0).Selected = True
             Dim rincian = Shown(Of detail_receivpiutang, IEnumerable(Of String))(Function(layar) Rows(layar.lv, 3), AddressOf daftar.DetailToolStripMenuItem.PerformClick)
             Assert.Equal({"1.000.000 | Kas Besar | ", "375.000 | Kas Besar | "}, rincian)
+            daftar.lv.Items(0).Selected = True
+            daftar.hapusInv.PerformClick()
+            Assert.Equal("0 0", Sql("SELECT (SELECT COUNT(*) FROM accounts_receivables) || ' ' || (SELECT COUNT(*) FROM receive_receivables)"))
             utama.Close()
         End Using
     End Sub

@@ -100,6 +100,13 @@ Public Class MasterTests
     Public Sub ResetDatabase_EmptiesTheTablesItNamesAfterConfirmation()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedProductionCost()
+            SeedItems()
+            Sql("INSERT INTO invoices (po_id, total, delivery_cost, discount, grand_total) VALUES (1, 1560000, 25000, 60000, 1525000)")
+            Sql("INSERT INTO accounts_receivables (po_id, invoice_id, total) VALUES (1, 1, 1375000)")
+            Dim hari = Date.Today.ToString("yyyy-MM-dd")
+            Sql("INSERT INTO receive_receivables (accreceiv_id, invoice_id, po_id, date, total, cash_id) VALUES (1, 1, 1, @p0, 300000, 1)", hari)
+            Sql("INSERT INTO used_items (po_id, date, total, description) VALUES (1, @p0, '2.00', '')", hari)
+            Sql("INSERT INTO used_item_lists (ui_id, item_id, total) VALUES (1, 1, '2.00')")
             Sql("INSERT INTO costs (date, description, total, cash_id) VALUES ('2026-03-10', 'Listrik', 350000, 1)")
             Sql("INSERT INTO capitals (date, total, cash_id) VALUES ('2026-03-01', 5000000, 1)")
             Dim utama = SignIn()
@@ -109,6 +116,13 @@ Public Class MasterTests
             Assert.Equal("0 0 0 1 1", Sql("SELECT (SELECT COUNT(*) FROM purchase_orders) || ' ' || (SELECT COUNT(*) FROM costs) || ' ' || (SELECT COUNT(*) FROM capitals)" &
                 " || ' ' || (SELECT COUNT(*) FROM customers) || ' ' || (SELECT COUNT(*) FROM cashs)"))
             Assert.IsType(Of Home)(utama.MdiChildren.Single())
+            Assert.Equal(0L, Sql("SELECT (SELECT COUNT(*) FROM po_items) + (SELECT COUNT(*) FROM invoices) + (SELECT COUNT(*) FROM accounts_receivables) + (SELECT COUNT(*) FROM receive_receivables)" &
+                " + (SELECT COUNT(*) FROM production_costs) + (SELECT COUNT(*) FROM production_cost_lists) + (SELECT COUNT(*) FROM used_items) + (SELECT COUNT(*) FROM used_item_lists)"))
+            utama.LaporanKasToolStripMenuItem.PerformClick()
+            Assert.Equal({"1 | Kas Besar | 0"}, Rows(utama.MdiChildren.OfType(Of Cashs)().Single().lv))
+            utama.StockToolStripMenuItem1.PerformClick()
+            WaitForLoad(utama)
+            Assert.Equal({"Benang | 0,00 | 0,00 | 0,00 | 0,00 | Gulung", "Kain | 0,00 | 0,00 | 0,00 | 0,00 | Meter"}, Rows(utama.MdiChildren.OfType(Of stocks)().Single().lv))
             utama.Close()
         End Using
     End Sub

@@ -27,6 +27,7 @@ Public Class MoneyTests
             Sql("INSERT INTO capitals (date, total, cash_id) VALUES ('2026-03-01', 5000000, 1)")
             Sql("INSERT INTO switch_cashs (date, from_cash_id, total, to_cash_id) VALUES ('2026-03-02', 1, 1000000, 2)")
             Sql("INSERT INTO purchase_orders (id, date, dp, cash_id) VALUES (1, '2026-03-05', 150000, 1)")
+            Sql("INSERT INTO accounts_receivables (po_id, invoice_id, total) VALUES (1, 1, 375000)")
             Sql("INSERT INTO receive_receivables (accreceiv_id, invoice_id, po_id, date, total, cash_id) VALUES (1, 1, 1, '2026-03-20', 375000, 2)")
             Sql("INSERT INTO costs (date, description, total, cash_id) VALUES ('2026-03-10', 'Listrik', 350000, 1)")
             Sql("INSERT INTO stores (id, date, inv_no, supplier_id, price, discount, total_price, cash_id) VALUES (1, '2026-03-11', 'N-01', 1, 200000, 0, 200000, 2)")
@@ -169,6 +170,7 @@ Public Class MoneyTests
             WaitForLoad(utama)
             Assert.Equal({"Data berhasil diubah", "Hapus dari daftar Persediaan?", "Data berhasil dihapus"}, boxes.Texts)
             Assert.Empty(daftar.lv.Items)
+            Assert.Equal(0L, Sql("SELECT COUNT(*) FROM store_items"))
             utama.Close()
         End Using
     End Sub
@@ -180,6 +182,7 @@ Public Class MoneyTests
             Dim hari = Date.Today.ToString("yyyy-MM-dd")
             Sql("INSERT INTO stores (id, date, inv_no, supplier_id, price, discount, total_price, cash_id) VALUES (1, @p0, 'N-01', 1, 81250, 0, 81250, 1)", hari)
             Sql("INSERT INTO store_items (id, store_id, item_id, price, quantity, total_price) VALUES (1, 1, 1, 12500, '2.50', 31250), (2, 1, 2, 5000, '10.00', 50000)")
+            Sql("INSERT INTO purchase_orders (id, date) VALUES (1, @p0)", hari)
             Sql("INSERT INTO used_items (po_id, date, total, description) VALUES (1, @p0, '1.00', '')", hari)
             Sql("INSERT INTO used_item_lists (ui_id, item_id, total) VALUES (1, 1, '1.00')")
             Dim utama = SignIn()

@@ -77,7 +77,7 @@ Public Class PurchaseOrderTests
             daftar.hapusCMproses.PerformClick()
             WaitFor(Function() daftar.lv.Items.Count = 0)
             Assert.Equal({"Hapus dari daftar Purchase Order?", "Data berhasil dihapus"}, boxes.Texts)
-            Assert.Equal(0L, Sql("SELECT COUNT(*) FROM purchase_orders"))
+            Assert.Equal("0 0", Sql("SELECT (SELECT COUNT(*) FROM purchase_orders) || ' ' || (SELECT COUNT(*) FROM po_items)"))
             utama.Close()
         End Using
     End Sub
