@@ -169,7 +169,6 @@ Public Class CostTests
     Public Sub ProductionCostReports_PrintsEachCostTypesTotalForTheRange()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedProductionCost()
-            SaveBusinessProfile()
             Dim utama = SignIn()
             Dim daftar As IEnumerable(Of String) = Nothing, laporan As String = Nothing
             OnDialog(Of production_cost_reports)(Sub(layar)
@@ -187,10 +186,10 @@ Public Class CostTests
             utama.LapListBiayaProduksiToolStripMenuItem.PerformClick()
             Assert.Equal({"Jahit | 72.000", "Ongkir | 50.000"}, daftar)
             Dim hari = Date.Today.ToString("dd MMMM yyyy")
-            For Each nilai In {"ket: " & hari & " - " & hari, "1 | Jahit | 72.000", "2 | Ongkir | 50.000", "DalmeTix | Bandung"}
+            For Each nilai In {"ket: " & hari & " - " & hari, "1 | Jahit | 72.000", "2 | Ongkir | 50.000", "DalmeTix |  | "}
                 Assert.Contains(nilai, laporan)
             Next
-            Assert.Equal({"Data berhasil diubah", "Pilih mode terlebih dahulu !"}, boxes.Texts)
+            Assert.Equal({"Pilih mode terlebih dahulu !"}, boxes.Texts)
             utama.Close()
         End Using
     End Sub

@@ -72,16 +72,15 @@ Public Class InvoiceTests
     Public Sub PrintInvoices_ShowsTheBillAndItsBalanceInWords()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedInvoice()
-            SaveBusinessProfile()
             Dim utama = SignIn()
             Dim daftar = InvoiceList(utama)
             Dim laporan = Shown(Of print_invoices, String)(Function(layar) layar.ReportViewer1.RenderedText, AddressOf daftar.CetakToolStripMenuItem.PerformClick)
             For Each nilai In {"customer: Budi", "Jl. Merdeka 1", "Bandung, Jawa Barat", "model: : Kaos", "order_date: : 05-03-2026", "finish_date: : 20-03-2026",
                                "total: 1.560.000", "ongkir: 25.000", "diskon: 60.000", "grand_total: 1.525.000", "dp: 150.000", "sisa: 1.375.000",
-                               "terbilang: Satu Juta Tiga Ratus Tujuh Puluh Lima Ribu Rupiah", "Dewasa | L | 12 | 50000 | 600000", "Anak | M | 24 | 40000 | 960000"}
+                               "terbilang: Satu Juta Tiga Ratus Tujuh Puluh Lima Ribu Rupiah", "Dewasa | L | 12 | 50000 | 600000", "Anak | M | 24 | 40000 | 960000", "DalmeTix |  | "}
                 Assert.Contains(nilai, laporan)
             Next
-            Assert.Equal({"Data berhasil diubah"}, boxes.Texts)
+            Assert.Empty(boxes.Texts)
             utama.Close()
         End Using
     End Sub

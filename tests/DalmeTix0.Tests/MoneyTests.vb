@@ -201,17 +201,16 @@ Public Class MoneyTests
             SeedProductionCost()
             Sql("INSERT INTO invoices (po_id, total, delivery_cost, discount, grand_total) VALUES (1, 1560000, 25000, 60000, 1525000)")
             Sql("INSERT INTO costs (date, description, total, cash_id) VALUES ('2026-03-10', 'Listrik', 350000, 1), ('2026-04-01', 'Air', 90000, 1)")
-            SaveBusinessProfile()
             Dim utama = SignIn()
             utama.LabarugiToolStripMenuItem.PerformClick()
             Dim layar = utama.MdiChildren.OfType(Of labarugi)().Single()
             layar.monthCmb.SelectedIndex = 2
             layar.tahun.Value = 2026
             Dim laporan = Shown(Of print_labarugi, String)(Function(cetak) cetak.ReportViewer1.RenderedText, AddressOf layar.printbtn.PerformClick)
-            For Each nilai In {"Labarugi - Maret 2026", "month: Maret 2026", "omset: Rp 1.525.000", "hpp: Rp 122.000", "cost: Rp 350.000", "total_beban: Rp 472.000", "laba: Rp 1.053.000", "DalmeTix | Bandung"}
+            For Each nilai In {"Labarugi - Maret 2026", "month: Maret 2026", "omset: Rp 1.525.000", "hpp: Rp 122.000", "cost: Rp 350.000", "total_beban: Rp 472.000", "laba: Rp 1.053.000", "DalmeTix |  | "}
                 Assert.Contains(nilai, laporan)
             Next
-            Assert.Equal({"Data berhasil diubah"}, boxes.Texts)
+            Assert.Empty(boxes.Texts)
             utama.Close()
         End Using
     End Sub

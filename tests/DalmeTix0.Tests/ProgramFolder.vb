@@ -4,13 +4,16 @@ Imports System.IO
 ''' Runs the program in its own folder, as the start command does: the tests' output folder, where
 ''' test.sh puts xunit.console, so Application.StartupPath and the working folder are one. Each
 ''' test starts there without data_storage.sqlite3 and the XML files the screens write for the
-''' reports, and leaves none behind.
+''' reports, and with the business profile dp.xml as the program ships it, and leaves it so.
 ''' </summary>
 Public Class ProgramFolder
     Implements IDisposable
 
     Private ReadOnly lama As String = Directory.GetCurrentDirectory()
     Public ReadOnly Path As String = Application.StartupPath
+
+    ' dp.xml as the build put it here, before any test saved the profile.
+    Private Shared ReadOnly profil As Byte() = File.ReadAllBytes(IO.Path.Combine(Application.StartupPath, "dp.xml"))
 
     Private Declare Function unlink Lib "libc" (ByVal nama As String) As Integer
 
@@ -27,6 +30,7 @@ Public Class ProgramFolder
                 unlink(berkas)
             Next
         Next
+        File.WriteAllBytes(IO.Path.Combine(Path, "dp.xml"), profil)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

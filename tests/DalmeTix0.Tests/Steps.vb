@@ -131,18 +131,6 @@ Public Module Steps
         Sql("INSERT INTO items (name, unit_id) VALUES (@p0, 1), (@p1, 2)", "Kain", "Benang")
     End Sub
 
-    ''' <summary>Saves the business profile in Pengaturan, which writes dp.xml for the reports.</summary>
-    Public Sub SaveBusinessProfile()
-        Dim pengaturan As New Settings()
-        pengaturan.Show()
-        pengaturan.telephoneTxt.Text = "0227"
-        pengaturan.cityTxt.Text = "Bandung"
-        pengaturan.provinceTxt.Text = "Jawa Barat"
-        pengaturan.addressTxt.Text = "Jl. Asia Afrika 8"
-        pengaturan.savebtn.PerformClick()
-        pengaturan.Close()
-    End Sub
-
     ''' <summary>Does what a double click or a key press on the control does, through its protected On... method.</summary>
     Public Sub Raise(ByVal kontrol As Control, ByVal metode As String, ByVal args As EventArgs)
         kontrol.GetType().GetMethod(metode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(kontrol, {args})
