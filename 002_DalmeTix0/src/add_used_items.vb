@@ -429,6 +429,7 @@ Public Class add_used_items
 
             conn.Close()
             Call WarnaListview(lv)
+            Call gTotal()
         Catch ex As Exception
             Call notif("error", ex.Message)
         End Try

@@ -114,10 +114,10 @@ Public Class CostTests
             Dim layar = utama.MdiChildren.OfType(Of add_used_items)().Single()
             WaitForLoad(utama)
             Assert.Equal({"1 | Kain | 2,50 | Meter", "2 | Benang | 10,00 | Gulung"}, Rows(layar.lv))
-            layar.lv.Items(1).Selected = True
-            layar.hapus.PerformClick()
+            Assert.Equal("12,50", layar.GtotalTxt.Text)
+            layar.descTxt.Text = "Potong ulang"
             layar.SaveBtn.PerformClick()
-            Assert.Equal("2.50|1", Sql("SELECT total || '|' || (SELECT COUNT(*) FROM used_item_lists) FROM used_items"))
+            Assert.Equal("12.50|Potong ulang|2", Sql("SELECT total || '|' || description || '|' || (SELECT COUNT(*) FROM used_item_lists) FROM used_items"))
             utama.ListPenggunaanBahanToolStripMenuItem.PerformClick()
             daftar = utama.MdiChildren.OfType(Of used_item_lists)().Single()
             daftar.lv.Items(0).Selected = True
