@@ -53,7 +53,7 @@ Public Class production_cost
     Private Sub HapusToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HapusToolStripMenuItem.Click
         Try
             If HapusData("Hapus biaya produksi PO " & lv.SelectedItems(0).SubItems(3).Text & "?", lv.SelectedItems(0).SubItems(1).Text,
-                         "DELETE FROM production_cost_lists WHERE pc_id = @id", "DELETE FROM production_costs WHERE id = @id") Then Timer1.Enabled = True
+                         "DELETE FROM production_costs WHERE id = @id") Then Timer1.Enabled = True
         Catch ex As Exception
             notif("error", ex.Message)
         End Try

@@ -56,7 +56,7 @@ Public Class used_item_lists
     Private Sub HapusToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HapusToolStripMenuItem.Click
         Try
             If HapusData("Hapus penggunaan bahan ini?", lv.SelectedItems(0).SubItems(1).Text,
-                         "DELETE FROM used_item_lists WHERE ui_id = @id", "DELETE FROM used_items WHERE id = @id") Then Timer1.Enabled = True
+                         "DELETE FROM used_items WHERE id = @id") Then Timer1.Enabled = True
         Catch ex As Exception
             notif("error", ex.Message)
         End Try
