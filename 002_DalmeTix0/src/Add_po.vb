@@ -8,10 +8,10 @@ Imports System.Data.SQLite
 Public Class Add_po
 
     ''' <summary>
-    ''' The id is year, day and month, then hour on the 12-hour clock, minute and second: 14 digits.
+    ''' The id is year, day and month, then hour on the 24-hour clock, minute and second: 14 digits.
     ''' clear() replaces it before a new PO is shown.
     ''' </summary>
-    Dim ids As String = Format(Now(), "yyyyddMM") & Format(Now(), "hhmmss")
+    Dim ids As String = Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
     Dim colors As Integer = 0
 
     ''' <summary>
@@ -324,7 +324,7 @@ Public Class Add_po
     Private Sub clear()
         ' Same 14-digit layout as the field initializer. idTxt must hold it, because simpan and
         ' Up_date refuse "0".
-        ids = Format(Now(), "yyyyddMM") & Format(Now(), "hhmmss")
+        ids = Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
         panel.Text = "ID : " & ids
         idTxt.Text = ids
 
@@ -460,10 +460,10 @@ Public Class Add_po
     ''' back. Select puts the caret at the end, since replacing the text resets it.
     ''' </summary>
     Private Sub dpTxt_TextChanged(sender As Object, e As EventArgs) Handles dpTxt.TextChanged
-        If dpTxt.Text <> "" Then
+        If IsNumeric(dpTxt.Text) Then
             dpTxt.Text = FormatNumber(dpTxt.Text, 0, TriState.True)
             dpTxt.Select(dpTxt.Text.Length + 1, 1)
-        Else
+        ElseIf dpTxt.Text = "" Then
             dpTxt.Text = 0
         End If
     End Sub
@@ -596,7 +596,7 @@ Public Class Add_po
                 Else
                     ' The id is drawn as the order is saved. clear() draws it within a second of
                     ' the order saved before, whose id or item ids (id + row) it may repeat.
-                    idTxt.Text = Format(Now(), "yyyyddMM") & Format(Now(), "hhmmss")
+                    idTxt.Text = Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
                     panel.Text = "ID : " & idTxt.Text
                     Connect()
 
@@ -647,11 +647,9 @@ Public Class Add_po
                     cmd.ExecuteNonQuery()
 
                     For i = 0 To lv.Items.Count - 1
-                        ' In VB a string plus an integer is numeric addition, not concatenation,
-                        ' so item ids are the PO id plus the row index: a PO id of 1000 gives
-                        ' items 1000, 1001 and 1002. A 14-digit id fits a Double exactly, so the
-                        ' result prints without an exponent.
-                        Dim ids As String = idTxt.Text + i
+                        ' Item ids are the PO id followed by the row index: a PO id of 1000
+                        ' gives items 10000, 10001 and 10002, so they cannot meet another PO's.
+                        Dim ids As String = idTxt.Text & i
 
                         Dim mySelect2 As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
                         cmd = New SQLiteCommand(mySelect2, conn)
@@ -739,14 +737,14 @@ Public Class Add_po
                     '----delete po_items order by id terus----------
 
                     Dim delqr As String = "delete from po_items where po_id = @po_id"
-                    ' Old item rows go first because the new rows reuse the same PO id plus index
+                    ' Old item rows go first because the new rows reuse the same PO id and index
                     ' ids; inserting before deleting would reuse ids already present.
                     cmd = New SQLiteCommand(delqr, conn)
                     cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
                     cmd.ExecuteNonQuery()
 
                     For i = 0 To lv.Items.Count - 1
-                        Dim ids As String = idTxt.Text + i
+                        Dim ids As String = idTxt.Text & i
 
                         Dim mySelect2 As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
                         cmd = New SQLiteCommand(mySelect2, conn)
@@ -851,7 +849,8 @@ Public Class Add_po
 
                 byteimg = IIf(IsDBNull(dr("img")), "", dr("img"))
                 Using gambar = New System.IO.MemoryStream(byteimg)
-                    pct_gambar.Image = Image.FromStream(gambar)
+                    ' A copy, because an image read from a stream needs that stream open.
+                    pct_gambar.Image = New Bitmap(Image.FromStream(gambar))
                 End Using
             End If
 
@@ -868,9 +867,9 @@ Public Class Add_po
                     .Items.Add(IIf(IsDBNull(dt.Rows(i).Item("order_type_id")), "", dt.Rows(i).Item("order_type_id")))
 
                     .Items(.Items.Count - 1).SubItems.Add(IIf(IsDBNull(dt.Rows(i).Item("order_type")), "", dt.Rows(i).Item("order_type")))
-                    .Items(.Items.Count - 1).SubItems.Add(IIf(IsDBNull(dt.Rows(i).Item("size_id")), "", FormatNumber(dt.Rows(i).Item("size_id"), 0, TriState.True)))
+                    .Items(.Items.Count - 1).SubItems.Add(If(IsDBNull(dt.Rows(i).Item("size_id")), "", FormatNumber(dt.Rows(i).Item("size_id"), 0, TriState.True)))
                     .Items(.Items.Count - 1).SubItems.Add(IIf(IsDBNull(dt.Rows(i).Item("size")), "", dt.Rows(i).Item("size")))
-                    .Items(.Items.Count - 1).SubItems.Add(IIf(IsDBNull(dt.Rows(i).Item("qty")), "", FormatNumber(dt.Rows(i).Item("qty"), 0, TriState.True)))
+                    .Items(.Items.Count - 1).SubItems.Add(If(IsDBNull(dt.Rows(i).Item("qty")), "", FormatNumber(dt.Rows(i).Item("qty"), 0, TriState.True)))
 
                 End With
             Next

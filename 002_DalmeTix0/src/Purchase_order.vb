@@ -119,7 +119,7 @@ Public Class Purchase_order
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("id")), "", dt.Rows(i).Item("id")))
                         ' Dates are shown as day-month-year with time, for example 05-03-2021
                         ' 14:07:00.
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("date")), "", Convert.ToDateTime(dt.Rows(i).Item("date")).ToString("dd-MM-yyyy HH:mm:ss")))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("date")), "", Convert.ToDateTime(dt.Rows(i).Item("date")).ToString("dd-MM-yyyy HH:mm:ss")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name")), "", dt.Rows(i).Item("name")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("model")), "", dt.Rows(i).Item("model")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("fabric_color")), "", dt.Rows(i).Item("fabric_color")))
@@ -138,10 +138,10 @@ Public Class Purchase_order
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_pricetag")), "", dt.Rows(i).Item("packing_pricetag")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_hanger")), "", dt.Rows(i).Item("packing_hanger")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_opp")), "", dt.Rows(i).Item("packing_opp")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("finish_date")), "", Convert.ToDateTime(dt.Rows(i).Item("finish_date")).ToString("dd-MM-yyyy HH:mm:ss")))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("finish_date")), "", Convert.ToDateTime(dt.Rows(i).Item("finish_date")).ToString("dd-MM-yyyy HH:mm:ss")))
                         ' The down payment is formatted with no decimals and with a leading zero
                         ' for fractions. Grouping follows the regional settings.
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("dp")), "", FormatNumber(dt.Rows(i).Item("dp"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("dp")), "", FormatNumber(dt.Rows(i).Item("dp"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name1")), "", dt.Rows(i).Item("name1")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("status")), "", dt.Rows(i).Item("status")))
 
@@ -179,7 +179,7 @@ Public Class Purchase_order
                     .Items.Add(no)
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("id")), "", dt.Rows(i).Item("id")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("date")), "", Convert.ToDateTime(dt.Rows(i).Item("date")).ToString("dd-MM-yyyy HH:mm:ss")))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("date")), "", Convert.ToDateTime(dt.Rows(i).Item("date")).ToString("dd-MM-yyyy HH:mm:ss")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name")), "", dt.Rows(i).Item("name")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("model")), "", dt.Rows(i).Item("model")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("fabric_color")), "", dt.Rows(i).Item("fabric_color")))
@@ -198,8 +198,8 @@ Public Class Purchase_order
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_pricetag")), "", dt.Rows(i).Item("packing_pricetag")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_hanger")), "", dt.Rows(i).Item("packing_hanger")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_opp")), "", dt.Rows(i).Item("packing_opp")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("finish_date")), "", Convert.ToDateTime(dt.Rows(i).Item("finish_date")).ToString("dd-MM-yyyy HH:mm:ss")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("dp")), "", FormatNumber(dt.Rows(i).Item("dp"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("finish_date")), "", Convert.ToDateTime(dt.Rows(i).Item("finish_date")).ToString("dd-MM-yyyy HH:mm:ss")))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("dp")), "", FormatNumber(dt.Rows(i).Item("dp"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name1")), "", dt.Rows(i).Item("name1")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("status")), "", dt.Rows(i).Item("status")))
 
@@ -244,7 +244,7 @@ Public Class Purchase_order
                         .Items.Add(no)
                         With .Items(.Items.Count - 1).SubItems
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("id")), "", dt.Rows(i).Item("id")))
-                            .Add(IIf(IsDBNull(dt.Rows(i).Item("date")), "", Convert.ToDateTime(dt.Rows(i).Item("date")).ToString("dd-MM-yyyy HH:mm:ss")))
+                            .Add(If(IsDBNull(dt.Rows(i).Item("date")), "", Convert.ToDateTime(dt.Rows(i).Item("date")).ToString("dd-MM-yyyy HH:mm:ss")))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("name")), "", dt.Rows(i).Item("name")))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("model")), "", dt.Rows(i).Item("model")))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("fabric_color")), "", dt.Rows(i).Item("fabric_color")))
@@ -263,8 +263,8 @@ Public Class Purchase_order
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_pricetag")), "", dt.Rows(i).Item("packing_pricetag")))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_hanger")), "", dt.Rows(i).Item("packing_hanger")))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("packing_opp")), "", dt.Rows(i).Item("packing_opp")))
-                            .Add(IIf(IsDBNull(dt.Rows(i).Item("finish_date")), "", Convert.ToDateTime(dt.Rows(i).Item("finish_date")).ToString("dd-MM-yyyy HH:mm:ss")))
-                            .Add(IIf(IsDBNull(dt.Rows(i).Item("dp")), "", FormatNumber(dt.Rows(i).Item("dp"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
+                            .Add(If(IsDBNull(dt.Rows(i).Item("finish_date")), "", Convert.ToDateTime(dt.Rows(i).Item("finish_date")).ToString("dd-MM-yyyy HH:mm:ss")))
+                            .Add(If(IsDBNull(dt.Rows(i).Item("dp")), "", FormatNumber(dt.Rows(i).Item("dp"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("name1")), "", dt.Rows(i).Item("name1")))
                             .Add(IIf(IsDBNull(dt.Rows(i).Item("status")), "", dt.Rows(i).Item("status")))
 

@@ -21,10 +21,14 @@ Public Class Settings
                 provinceTxt.Text = dr.Item("province")
                 addressTxt.Text = dr.Item("address")
 
-                Dim bt1 As Byte() = IIf(IsDBNull(dr.Item("logo")), "", dr.Item("logo"))
-                Using ms3 As New MemoryStream(bt1)
-                    pct_gambar.Image = System.Drawing.Image.FromStream(ms3)
-                End Using
+                ' A null logo leaves the picture as it is.
+                If Not IsDBNull(dr.Item("logo")) Then
+                    Dim bt1 As Byte() = dr.Item("logo")
+                    Using ms3 As New MemoryStream(bt1)
+                        ' A copy, because an image read from a stream needs that stream open.
+                        pct_gambar.Image = New Bitmap(System.Drawing.Image.FromStream(ms3))
+                    End Using
+                End If
             End If
             conn.Close()
         Catch ex As Exception
@@ -152,7 +156,7 @@ Public Class Settings
                         row(2) = IIf(IsDBNull(dr.Item("province")), "", dr.Item("province"))
                         row(3) = IIf(IsDBNull(dr.Item("address")), "", dr.Item("address"))
                         row(4) = IIf(IsDBNull(dr.Item("telephone")), "", dr.Item("telephone"))
-                        row(5) = IIf(IsDBNull(dr.Item("logo")), "", dr.Item("logo"))
+                        row(5) = IIf(IsDBNull(dr.Item("logo")), DBNull.Value, dr.Item("logo"))
                         ds.Tables(0).Rows.Add(row)
                     End If
                 End Using

@@ -44,13 +44,13 @@ Public Class Store_items
                     .Items.Add(IIf(IsDBNull(dt.Rows(i).Item("id1")) = True, "", dt.Rows(i).Item("id1")))
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name")) = True, "", dt.Rows(i).Item("name")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("price")) = True, "", FormatNumber(dt.Rows(i).Item("price"), 0, TriState.True)))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("price")) = True, "", FormatNumber(dt.Rows(i).Item("price"), 0, TriState.True)))
                         ' Quantity is parsed as en-US and shown as id-ID, so 1234.5 becomes
                         ' "1.234,50". A null quantity makes the parse throw, which leaves the rows
                         ' added so far.
                         Dim nmdouble As Decimal = Decimal.Parse(dt.Rows(i).Item("quantity").ToString(), CultureInfo.GetCultureInfo("en-US"))
                         .Add(nmdouble.ToString("N", CultureInfo.GetCultureInfo("id-ID")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("total_price")) = True, "", FormatNumber(dt.Rows(i).Item("total_price"), 0, TriState.True)))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("total_price")) = True, "", FormatNumber(dt.Rows(i).Item("total_price"), 0, TriState.True)))
                     End With
 
                 End With

@@ -44,14 +44,14 @@ Public Class Stores
                     ' "id" is the stores id only because stores is listed first in SELECT *.
                     ' Reordering the joins would change which table's id appears here.
                     .Add(IIf(IsDBNull(dt.Rows(i)("id")), "", dt.Rows(i)("id")))
-                    .Add(IIf(IsDBNull(dt.Rows(i)("date")), "", Convert.ToDateTime(dt.Rows(i)("date")).ToString("dd-MM-yyyy")))
+                    .Add(If(IsDBNull(dt.Rows(i)("date")), "", Convert.ToDateTime(dt.Rows(i)("date")).ToString("dd-MM-yyyy")))
 
                     .Add(IIf(IsDBNull(dt.Rows(i)("inv_no")), "", dt.Rows(i)("inv_no")))
                     .Add(IIf(IsDBNull(dt.Rows(i)("name")), "", dt.Rows(i)("name")))
 
-                    .Add(IIf(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, , , TriState.True)))
-                    .Add(IIf(IsDBNull(dt.Rows(i)("discount")), "", FormatNumber(dt.Rows(i)("discount"), 0, , , TriState.True)))
-                    .Add(IIf(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, , , TriState.True)))
+                    .Add(If(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, , , TriState.True)))
+                    .Add(If(IsDBNull(dt.Rows(i)("discount")), "", FormatNumber(dt.Rows(i)("discount"), 0, , , TriState.True)))
+                    .Add(If(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, , , TriState.True)))
 
                     ' The join returns two "name" columns, so the table renames the second one to
                     ' "name1". That column is the cash account's name only while suppliers is

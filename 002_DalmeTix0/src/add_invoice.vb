@@ -97,7 +97,7 @@ Public Class add_invoice
                     finishDateTxt.Text = IIf(IsDBNull(dr.Item("finish_date")), "", dr.Item("finish_date"))
                     customerTxt.Text = IIf(IsDBNull(dr.Item("name")), "", dr.Item("name"))
                     modelTxt.Text = IIf(IsDBNull(dr.Item("model")), "", dr.Item("model"))
-                    dpTxt.Text = IIf(IsDBNull(dr.Item("dp")), "", FormatNumber(dr.Item("dp"), 0, vbTrue))
+                    dpTxt.Text = If(IsDBNull(dr.Item("dp")), "", FormatNumber(dr.Item("dp"), 0, vbTrue))
                 End If
                 lv.Items.Clear() 'mengosongkan data pada listview sebelum di load ulang sesuai kondisi
                 Dim tot_price As Integer = 0
@@ -112,11 +112,11 @@ Public Class add_invoice
                         With .Items(.Items.Count - 1).SubItems
                             .Add(IIf(IsDBNull(dt.Rows(i)("order_type_id")), "", dt.Rows(i)("order_type_id")))
                             .Add(IIf(IsDBNull(dt.Rows(i)("order_type")), "", dt.Rows(i)("order_type")))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("size_id")), "", FormatNumber(dt.Rows(i)("size_id"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("size_id")), "", FormatNumber(dt.Rows(i)("size_id"), 0, vbTrue)))
                             .Add(IIf(IsDBNull(dt.Rows(i)("size")), "", dt.Rows(i)("size")))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, vbTrue)))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("qty")), "", FormatNumber(dt.Rows(i)("qty"), 0, vbTrue)))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("qty")), "", FormatNumber(dt.Rows(i)("qty"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, vbTrue)))
                             ' Sums the raw stored total_price, not the formatted text. The sum is
                             ' an Integer, so a total past 2,147,483,647 throws and lands in the
                             ' Catch with the list half filled.
@@ -154,7 +154,7 @@ Public Class add_invoice
                 modelTxt.Text = IIf(IsDBNull(dr.Item("model")), "", dr.Item("model"))
                 ' dpTxt must be filled here, before the invoice query, because the balance below
                 ' subtracts it.
-                dpTxt.Text = IIf(IsDBNull(dr.Item("dp")), "", FormatNumber(dr.Item("dp"), 0, vbTrue))
+                dpTxt.Text = If(IsDBNull(dr.Item("dp")), "", FormatNumber(dr.Item("dp"), 0, vbTrue))
             End If
             cmd = New SQLite.SQLiteCommand("SELECT * FROM invoices INNER JOIN purchase_orders ON invoices.po_id = purchase_orders.id WHERE invoices.po_id = @poId LIMIT 1", conn)
             cmd.Parameters.AddWithValue("@poId", poId)
@@ -163,13 +163,13 @@ Public Class add_invoice
             dr.Read()
             If dr.HasRows Then
                 invIdTxt.Text = IIf(IsDBNull(dr.Item("id")), "", dr.Item("id"))
-                totalTxt.Text = IIf(IsDBNull(dr.Item("total")), "", FormatNumber(dr.Item("total"), 0, vbTrue))
+                totalTxt.Text = If(IsDBNull(dr.Item("total")), "", FormatNumber(dr.Item("total"), 0, vbTrue))
                 ' Each of these assignments raises TextChanged and recomputes grand total and
                 ' balance from partly loaded fields; the stored grand_total and the balance line
                 ' below overwrite that result.
-                delivery_cost.Text = IIf(IsDBNull(dr.Item("delivery_cost")), "", FormatNumber(dr.Item("delivery_cost"), 0, vbTrue))
-                discountTxt.Text = IIf(IsDBNull(dr.Item("discount")), "", FormatNumber(dr.Item("discount"), 0, vbTrue))
-                grand_totalTxt.Text = IIf(IsDBNull(dr.Item("grand_total")), "", FormatNumber(dr.Item("grand_total"), 0, vbTrue))
+                delivery_cost.Text = If(IsDBNull(dr.Item("delivery_cost")), "", FormatNumber(dr.Item("delivery_cost"), 0, vbTrue))
+                discountTxt.Text = If(IsDBNull(dr.Item("discount")), "", FormatNumber(dr.Item("discount"), 0, vbTrue))
+                grand_totalTxt.Text = If(IsDBNull(dr.Item("grand_total")), "", FormatNumber(dr.Item("grand_total"), 0, vbTrue))
                 ' Balance is the stored grand total minus the down payment, e.g. 975,000 - 300,000
                 ' = 675,000.
                 balanceTxt.Text = FormatNumber(grand_totalTxt.Text - dpTxt.Text, 0, vbTrue)
@@ -186,11 +186,11 @@ Public Class add_invoice
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(dt.Rows(i)("order_type_id")), "", dt.Rows(i)("order_type_id")))
                         .Add(IIf(IsDBNull(dt.Rows(i)("order_type")), "", dt.Rows(i)("order_type")))
-                        .Add(IIf(IsDBNull(dt.Rows(i)("size_id")), "", FormatNumber(dt.Rows(i)("size_id"), 0, vbTrue)))
+                        .Add(If(IsDBNull(dt.Rows(i)("size_id")), "", FormatNumber(dt.Rows(i)("size_id"), 0, vbTrue)))
                         .Add(IIf(IsDBNull(dt.Rows(i)("size")), "", dt.Rows(i)("size")))
-                        .Add(IIf(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, vbTrue)))
-                        .Add(IIf(IsDBNull(dt.Rows(i)("qty")), "", FormatNumber(dt.Rows(i)("qty"), 0, vbTrue)))
-                        .Add(IIf(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, vbTrue)))
+                        .Add(If(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, vbTrue)))
+                        .Add(If(IsDBNull(dt.Rows(i)("qty")), "", FormatNumber(dt.Rows(i)("qty"), 0, vbTrue)))
+                        .Add(If(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, vbTrue)))
                     End With
                 End With
             Next
@@ -218,11 +218,11 @@ Public Class add_invoice
                         With .Items(.Items.Count - 1).SubItems
                             .Add(IIf(IsDBNull(dt.Rows(i)("order_type_id")), "", dt.Rows(i)("order_type_id")))
                             .Add(IIf(IsDBNull(dt.Rows(i)("order_type")), "", dt.Rows(i)("order_type")))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("size_id")), "", FormatNumber(dt.Rows(i)("size_id"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("size_id")), "", FormatNumber(dt.Rows(i)("size_id"), 0, vbTrue)))
                             .Add(IIf(IsDBNull(dt.Rows(i)("size")), "", dt.Rows(i)("size")))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, vbTrue)))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("qty")), "", FormatNumber(dt.Rows(i)("qty"), 0, vbTrue)))
-                            .Add(IIf(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("price")), "", FormatNumber(dt.Rows(i)("price"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("qty")), "", FormatNumber(dt.Rows(i)("qty"), 0, vbTrue)))
+                            .Add(If(IsDBNull(dt.Rows(i)("total_price")), "", FormatNumber(dt.Rows(i)("total_price"), 0, vbTrue)))
                             tot_price += IIf(IsDBNull(dt.Rows(i)("total_price")), 0, dt.Rows(i)("total_price"))
                         End With
                     End With
@@ -336,7 +336,7 @@ Public Class add_invoice
 
     Private Sub delivery_cost_TextChanged(sender As Object, e As EventArgs) Handles delivery_cost.TextChanged
         'RIBETAN TITIK
-        If Not delivery_cost.Text = "" Then
+        If IsNumeric(delivery_cost.Text) Then
             ' Reformatting sets Text again and re-enters this handler; the second pass produces
             ' the same string, so it stops there. Typing 15000 shows 15,000, with the separator
             ' taken from regional settings.
@@ -345,7 +345,7 @@ Public Class add_invoice
             ' Setting Text puts the caret at the start; this moves it back to the end so typing
             ' continues naturally.
             delivery_cost.Select(delivery_cost.Text.Length + 1, 1)
-        Else
+        ElseIf delivery_cost.Text = "" Then
             ' An emptied box becomes 0 and goes through the formatting branch on re-entry. A digit
             ' typed after that 0, such as "05", is reformatted to 5.
             delivery_cost.Text = 0
@@ -361,11 +361,11 @@ Public Class add_invoice
 
     Private Sub discountTxt_TextChanged(sender As Object, e As EventArgs) Handles discountTxt.TextChanged
         'RIBETAN TITIK
-        If Not discountTxt.Text = "" Then
+        If IsNumeric(discountTxt.Text) Then
             discountTxt.Text = FormatNumber(discountTxt.Text, 0, vbTrue)
             results()
             discountTxt.Select(discountTxt.Text.Length + 1, 1)
-        Else
+        ElseIf discountTxt.Text = "" Then
             discountTxt.Text = 0
             results()
         End If
@@ -477,13 +477,16 @@ Public Class add_invoice
                     cmd.Parameters.AddWithValue("@id", invIdTxt.Text)
                     cmd.ExecuteNonQuery()
 
-                    ' Updates by invoice_id only, so an invoice saved with a zero balance has no
-                    ' row here, and nothing changes even if the balance is now positive.
+                    ' An invoice saved with a zero balance has no receivable yet: one is added
+                    ' when the balance is now positive, as Simpan does.
                     strSQLAR = "UPDATE accounts_receivables SET total = @total WHERE invoice_id = @invoice_id"
                     cmd = New SQLite.SQLiteCommand(strSQLAR, conn) 'bagian sisa yang harus dibayar customer akan masuk di accounts_receivables
                     cmd.Parameters.AddWithValue("@total", FormatNumber(balanceTxt.Text, 0, vbUseDefault, vbUseDefault, vbFalse))
                     cmd.Parameters.AddWithValue("@invoice_id", invIdTxt.Text)
-                    cmd.ExecuteNonQuery()
+                    If cmd.ExecuteNonQuery() = 0 And balanceTxt.Text > 0 Then
+                        cmd.CommandText = "INSERT INTO accounts_receivables (po_id,invoice_id,total) SELECT po_id, id, @total FROM invoices WHERE id = @invoice_id"
+                        cmd.ExecuteNonQuery()
+                    End If
 
                     conn.Close()
                     notif("update", "")
@@ -514,13 +517,15 @@ Public Class add_invoice
     End Sub
 
     Private Sub balanceTxt_TextChanged(sender As Object, e As EventArgs) Handles balanceTxt.TextChanged
-        ' The message is cleared only when the balance is exactly 0.
+        ' The message shows while the balance is negative and is cleared otherwise.
         If balanceTxt.Text <= 0 Then
             If balanceTxt.Text < 0 Then
                 sisaInfoTxt.Text = "Nilai sisa tidak boleh dibawah Rp 0"
             Else
                 sisaInfoTxt.Text = ""
             End If
+        Else
+            sisaInfoTxt.Text = ""
         End If
     End Sub
 End Class

@@ -103,7 +103,7 @@ Public Class add_production_costs
     End Sub
 
     Private Sub costTxt_TextChanged(sender As Object, e As EventArgs) Handles costTxt.TextChanged
-        If costTxt.Text <> "" Then
+        If IsNumeric(costTxt.Text) Then
             ' Setting Text raises TextChanged again. The second pass reformats an already grouped
             ' string to the same text, so the handler settles. For example, "1500000" becomes
             ' "1,500,000" with the locale's grouping symbol.
@@ -111,7 +111,7 @@ Public Class add_production_costs
             ' Assigning Text moves the caret to the start; this puts it back at the end so typing
             ' can continue.
             costTxt.Select(costTxt.Text.Length + 1, 1)
-        Else
+        ElseIf costTxt.Text = "" Then
             ' An emptied box is written back as 0, so clearing it after an add leaves 0 showing.
             costTxt.Text = 0
         End If
@@ -183,11 +183,13 @@ Public Class add_production_costs
     End Sub
     Private Sub hapus_Click(sender As Object, e As EventArgs) Handles hapus.Click
         lv.SelectedItems(0).Remove()
+        ' No row is selected after the removal, so Hapus hides until lv_MouseUp shows it again.
+        hapus.Visible = False
         Call gTotal()
     End Sub
     Private Sub gTotal()
         On Error Resume Next
-        Dim gt As Integer = 0
+        Dim gt As Decimal = 0
         If lv.Items.Count > 0 Then
             For i = 0 To lv.Items.Count - 1
                 ' Grouping symbols are stripped so the text can be summed. For example, "300,000"
@@ -282,6 +284,8 @@ Public Class add_production_costs
                     Call notif("save", "")
                     lv.Items.Clear()
                     GtotalTxt.Text = "0"
+                    ' The saved order drops out of the list, as add_used_items does after a save.
+                    dtcmb_po("")
                 ElseIf SaveBtn.Text = "Update" Then
                     ' Update rebuilds the list rather than editing it. Every row for this order is
                     ' deleted, the list view is inserted again, and then the header total is
@@ -348,9 +352,9 @@ Public Class add_production_costs
                 .Items.Add(IIf(IsDBNull(dt.Rows(i)("ct_id")) = True, "", dt.Rows(i)("ct_id")))
                 With .Items(.Items.Count - 1).SubItems
                     .Add(IIf(IsDBNull(dt.Rows(i)("cost_name")) = True, "", dt.Rows(i)("cost_name")))
-                    .Add(IIf(IsDBNull(dt.Rows(i)("qty")) = True, "", FormatNumber(dt.Rows(i)("qty"), 0, TriState.True)))
-                    .Add(IIf(IsDBNull(dt.Rows(i)("total")) = True, "", FormatNumber(dt.Rows(i)("total"), 0, TriState.True)))
-                    .Add(IIf(IsDBNull(dt.Rows(i)("grand_total")) = True, "", FormatNumber(dt.Rows(i)("grand_total"), 0, TriState.True)))
+                    .Add(If(IsDBNull(dt.Rows(i)("qty")) = True, "", FormatNumber(dt.Rows(i)("qty"), 0, TriState.True)))
+                    .Add(If(IsDBNull(dt.Rows(i)("total")) = True, "", FormatNumber(dt.Rows(i)("total"), 0, TriState.True)))
+                    .Add(If(IsDBNull(dt.Rows(i)("grand_total")) = True, "", FormatNumber(dt.Rows(i)("grand_total"), 0, TriState.True)))
                 End With
                 ' The picker ends on the date of the last row. Rows saved from this form share one
                 ' date.

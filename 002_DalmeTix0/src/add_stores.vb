@@ -4,9 +4,9 @@ Imports System.Globalization
 Public Class add_stores
     ''' <summary>
     ''' Built once when the form is created: day, month and year, then hour, minute and second on a
-    ''' 12-hour clock, 14 digits in all. clear() reapplies this same value in insert mode.
+    ''' 24-hour clock, 14 digits in all. clear() reapplies this same value in insert mode.
     ''' </summary>
-    Dim ids As String = Format(Now(), "ddMMyyyy") & Format(Now(), "hhmmss")
+    Dim ids As String = Format(Now(), "ddMMyyyy") & Format(Now(), "HHmmss")
     Dim colors As Integer = 0
     ''' <summary>
     ''' The form fills the area reported by AssistantModule. The list view takes the height left
@@ -156,13 +156,13 @@ Public Class add_stores
     ''' same path.
     ''' </summary>
     Private Sub priceTxt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles priceTxt.TextChanged
-        If Not (priceTxt.Text = "") Then
+        If IsNumeric(priceTxt.Text) Then
             priceTxt.Text = FormatNumber(priceTxt.Text, 0, True)
             ' Formatting replaces the text, so the caret is moved back to the end to let typing
             ' continue.
             priceTxt.Select(priceTxt.Text.Length + 1, 1)
             getTotal(priceTxt.Text, qtyTxt.Text)
-        Else
+        ElseIf priceTxt.Text = "" Then
             priceTxt.Text = 0
         End If
     End Sub
@@ -272,10 +272,10 @@ Public Class add_stores
         End If
     End Sub
     Private Sub discountTxt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles discountTxt.TextChanged
-        If Not (discountTxt.Text = "") Then
+        If IsNumeric(discountTxt.Text) Then
             discountTxt.Text = FormatNumber(discountTxt.Text, 0, True)
             discountTxt.Select(discountTxt.Text.Length + 1, 1)
-        Else
+        ElseIf discountTxt.Text = "" Then
             discountTxt.Text = 0
         End If
     End Sub
@@ -297,7 +297,7 @@ Public Class add_stores
                     If savebtn.Text = "Simpan" Then
                         ' The id is drawn as the purchase is saved: the one clear() shows is the id
                         ' of the purchase saved last.
-                        idTxt.Text = Format(Now(), "ddMMyyyy") & Format(Now(), "hhmmss")
+                        idTxt.Text = Format(Now(), "ddMMyyyy") & Format(Now(), "HHmmss")
                         Connect()
                         Dim qS As String = "INSERT INTO stores(id,date,inv_no,supplier_id,price,discount,total_price,cash_id)values(@id,@date,@inv_no,@supplier_id,@price,@discount,@total_price,@cash_id)"
                         cmd = New SQLiteCommand(qS, conn)
@@ -323,11 +323,9 @@ Public Class add_stores
                             ' "N" form with the grouping commas stripped: "1.234,50" becomes
                             ' 1234.5, then "1,234.50", then "1234.50".
                             nums = Decimal.Parse(lv.Items(i).SubItems(3).Text, CultureInfo.GetCultureInfo("id-ID"))
-                            ' VB's + with a String and an Integer adds numerically rather than
-                            ' concatenating, so each line id is the store id plus the row index
-                            ' (id "100", row 2 gives "102"). Reading idTxt as a number only works
-                            ' while it holds digits only.
-                            Dim ids1 As String = (idTxt.Text + i)
+                            ' Each line id is the store id followed by the row index (id "100",
+                            ' row 2 gives "1002"), so it cannot meet another purchase's lines.
+                            Dim ids1 As String = (idTxt.Text & i)
                             Dim q1 As String = "INSERT INTO store_items(id,store_id,item_id,price,quantity,total_price)values(@id,@store_id,@item_id,@price,@quantity,@total_price)"
                             cmd = New SQLiteCommand(q1, conn)
                             cmd.Parameters.AddWithValue("@id", ids1)
@@ -361,29 +359,30 @@ Public Class add_stores
                         conn.Close()
                         Connect()
                         ' Updating replaces every line row: the old rows are deleted and the list
-                        ' is reinserted, so line ids are regenerated from the store id plus the
-                        ' row index.
-                        Dim q2 As String = "delete from store_items where store_id = @store_id"
-                        cmd = New SQLiteCommand(q2, conn)
-                        cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
-                        cmd.ExecuteNonQuery()
-                        conn.Close()
-
-                        Connect()
-                        Dim nums As Decimal
-                        For i As Integer = 0 To lv.Items.Count - 1
-                            nums = Decimal.Parse(lv.Items(i).SubItems(3).Text, CultureInfo.GetCultureInfo("id-ID"))
-                            Dim ids1 As String = (idTxt.Text + i)
-                            Dim q1 As String = "INSERT INTO store_items(id,store_id,item_id,price,quantity,total_price)values(@id,@store_id,@item_id,@price,@quantity,@total_price)"
-                            cmd = New SQLiteCommand(q1, conn)
-                            cmd.Parameters.AddWithValue("@id", ids1)
+                        ' is reinserted, so line ids are regenerated from the store id and the
+                        ' row index. One transaction, so a failed insert keeps the old rows.
+                        Using trans As SQLiteTransaction = conn.BeginTransaction()
+                            Dim q2 As String = "delete from store_items where store_id = @store_id"
+                            cmd = New SQLiteCommand(q2, conn)
                             cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
-                            cmd.Parameters.AddWithValue("@item_id", lv.Items(i).SubItems(0).Text)
-                            cmd.Parameters.AddWithValue("@price", FormatNumber(lv.Items(i).SubItems(2).Text, 0, , , False))
-                            cmd.Parameters.AddWithValue("@quantity", nums.ToString("N", CultureInfo.GetCultureInfo("en-US")).Replace(",", String.Empty))
-                            cmd.Parameters.AddWithValue("@total_price", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , False))
                             cmd.ExecuteNonQuery()
-                        Next
+
+                            Dim nums As Decimal
+                            For i As Integer = 0 To lv.Items.Count - 1
+                                nums = Decimal.Parse(lv.Items(i).SubItems(3).Text, CultureInfo.GetCultureInfo("id-ID"))
+                                Dim ids1 As String = (idTxt.Text & i)
+                                Dim q1 As String = "INSERT INTO store_items(id,store_id,item_id,price,quantity,total_price)values(@id,@store_id,@item_id,@price,@quantity,@total_price)"
+                                cmd = New SQLiteCommand(q1, conn)
+                                cmd.Parameters.AddWithValue("@id", ids1)
+                                cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
+                                cmd.Parameters.AddWithValue("@item_id", lv.Items(i).SubItems(0).Text)
+                                cmd.Parameters.AddWithValue("@price", FormatNumber(lv.Items(i).SubItems(2).Text, 0, , , False))
+                                cmd.Parameters.AddWithValue("@quantity", nums.ToString("N", CultureInfo.GetCultureInfo("en-US")).Replace(",", String.Empty))
+                                cmd.Parameters.AddWithValue("@total_price", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , False))
+                                cmd.ExecuteNonQuery()
+                            Next
+                            trans.Commit()
+                        End Using
                         conn.Close()
 
                         Dim kondisi As String = "update"
@@ -435,13 +434,13 @@ Public Class add_stores
                     .Items.Add(IIf(IsDBNull(data.Rows(i)("id1")), "", data.Rows(i)("id1")))
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(data.Rows(i)("name")), "", data.Rows(i)("name")))
-                        .Add(IIf(IsDBNull(data.Rows(i)("price")), "", FormatNumber(data.Rows(i)("price"), 0, True)))
+                        .Add(If(IsDBNull(data.Rows(i)("price")), "", FormatNumber(data.Rows(i)("price"), 0, True)))
                         Dim nums As Decimal
                         ' This reverses the save format: the stored en-US quantity is parsed, then
                         ' shown in id-ID form, so it parses again at save time.
                         nums = Decimal.Parse(data.Rows(i)("quantity").ToString(), CultureInfo.GetCultureInfo("en-US"))
                         .Add(nums.ToString("N", CultureInfo.GetCultureInfo("id-ID")))
-                        .Add(IIf(IsDBNull(data.Rows(i)("total_price")), "", FormatNumber(data.Rows(i)("total_price"), 0, True)))
+                        .Add(If(IsDBNull(data.Rows(i)("total_price")), "", FormatNumber(data.Rows(i)("total_price"), 0, True)))
                     End With
                 End With
             Next

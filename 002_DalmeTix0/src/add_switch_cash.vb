@@ -68,7 +68,7 @@ Public Class add_switch_cash
     End Sub
 
     Private Sub totalTxt_TextChanged(sender As Object, e As EventArgs) Handles totalTxt.TextChanged
-        If totalTxt.Text <> "" Then
+        If IsNumeric(totalTxt.Text) Then
             ' This regroups the digits, e.g. "1234567" becomes "1,234,567" under an English
             ' culture. Setting Text raises TextChanged again, but the already grouped text formats
             ' to itself, so the recursion stops.
@@ -76,7 +76,7 @@ Public Class add_switch_cash
             ' Setting Text puts the caret at the start, so it is moved back to the end for
             ' continued typing.
             totalTxt.Select(totalTxt.Text.Length + 1, 1)
-        Else
+        ElseIf totalTxt.Text = "" Then
             totalTxt.Text = 0
         End If
     End Sub
@@ -163,6 +163,8 @@ Public Class add_switch_cash
                 notif("notreg")
             ElseIf totalTxt.Text = "" Or fromcashCmb.Text = "" Or tocashCmb.Text = "" Then
                 notif("warning", "Data belum lengkap")
+            ElseIf fromcashCmb.Text = tocashCmb.Text Then
+                notif("warning", "Kas masuk dan Kas keluar harus berbeda")
             Else
                 Connect()
                 Idx = idTxt.Text

@@ -227,6 +227,8 @@ Public Class add_used_items
     End Sub
     Private Sub hapus_Click(sender As Object, e As EventArgs) Handles hapus.Click
         lv.SelectedItems(0).Remove()
+        ' No row is selected after the removal, so Hapus hides until lv_MouseUp shows it again.
+        hapus.Visible = False
         Call gTotal()
     End Sub
     ''' <summary>

@@ -55,9 +55,9 @@ Public Class costs
                     .Items.Add(no)
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(ds.Rows(i).Item("id")), "", ds.Rows(i).Item("id"))) 'id
-                        .Add(IIf(IsDBNull(ds.Rows(i).Item("date")), "", Convert.ToDateTime(ds.Rows(i).Item("date")).ToString("dd-MM-yyyy"))) 'tanggal
+                        .Add(If(IsDBNull(ds.Rows(i).Item("date")), "", Convert.ToDateTime(ds.Rows(i).Item("date")).ToString("dd-MM-yyyy"))) 'tanggal
                         .Add(IIf(IsDBNull(ds.Rows(i).Item("description")), "", ds.Rows(i).Item("description"))) 'keterangan
-                        .Add(IIf(IsDBNull(ds.Rows(i).Item("total")), "", FormatNumber(ds.Rows(i).Item("total"), 0, TriState.True))) 'total
+                        .Add(If(IsDBNull(ds.Rows(i).Item("total")), "", FormatNumber(ds.Rows(i).Item("total"), 0, TriState.True))) 'total
                         .Add(IIf(IsDBNull(ds.Rows(i).Item("cash_id")), "", ds.Rows(i).Item("cash_id")))
                         .Add(IIf(IsDBNull(ds.Rows(i).Item("name")), "", ds.Rows(i).Item("name")))
                     End With
@@ -137,8 +137,8 @@ Public Class costs
 
         add_cost.idTxt.Text = lv.SelectedItems(0).SubItems(1).Text
         ' This parses the text written in ShowAll, so the "dd-MM-yyyy" format there and this
-        ' conversion must stay in step.
-        add_cost.tanggal.Value = CDate(lv.SelectedItems(0).SubItems(2).Text)
+        ' conversion must stay in step, whatever the culture's date order.
+        add_cost.tanggal.Value = Date.ParseExact(lv.SelectedItems(0).SubItems(2).Text, "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture)
         add_cost.descTxt.Text = lv.SelectedItems(0).SubItems(3).Text
         add_cost.totalTxt.Text = lv.SelectedItems(0).SubItems(4).Text
         ' This reads the zero-width "Kas Id" column. Column order in header_lv must match the

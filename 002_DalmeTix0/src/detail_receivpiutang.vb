@@ -42,8 +42,8 @@ Public Class detail_receivpiutang
                     .Items.Add(no)
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(dt.Rows(C).Item("id")) = True, "", dt.Rows(C).Item("id")))
-                        .Add(IIf(IsDBNull(dt.Rows(C).Item("date")) = True, "", Convert.ToDateTime(dt.Rows(C).Item("date")).ToString("dd/MM/yyyy")))
-                        .Add(IIf(IsDBNull(dt.Rows(C).Item("total")) = True, "", FormatNumber(dt.Rows(C).Item("total"), 0)))
+                        .Add(If(IsDBNull(dt.Rows(C).Item("date")) = True, "", Convert.ToDateTime(dt.Rows(C).Item("date")).ToString("dd/MM/yyyy")))
+                        .Add(If(IsDBNull(dt.Rows(C).Item("total")) = True, "", FormatNumber(dt.Rows(C).Item("total"), 0)))
                         .Add(IIf(IsDBNull(dt.Rows(C).Item("name")) = True, "", dt.Rows(C).Item("name")))
                         .Add(IIf(IsDBNull(dt.Rows(C).Item("description")) = True, "", dt.Rows(C).Item("description")))
                     End With
@@ -66,7 +66,7 @@ Public Class detail_receivpiutang
         Dim c As New SQLite.SQLiteCommand("SELECT SUM(total) From receive_receivables WHERE accreceiv_id = @id", conn)
         c.Parameters.AddWithValue("@id", piutangIdTxt.Text)
         ' Zero payments gives a DBNull sum, which is shown as 0.
-        Dim o As Integer = IIf(IsDBNull(c.ExecuteScalar), 0, c.ExecuteScalar)
+        Dim o As Decimal = IIf(IsDBNull(c.ExecuteScalar), 0, c.ExecuteScalar)
         ttlTerimaPiutangTxt.Text = FormatNumber(o, 0)
         ' The remaining balance is the total receivable text minus the sum received, e.g.
         ' 1,000,000 - 400,000 = 600,000.

@@ -218,7 +218,7 @@ Public Class getlisensi
                 Main.Cursor = Cursors.Default
                 MsgBox(txtSn.Text & " Sudah tedaftar." & vbCr & vbCr & "Jika anda sudah membeli lisensi silahkan [cek ketersediaan kode lisensi]", MsgBoxStyle.Exclamation, "Gagal")
             Else
-                Me.Cursor = Cursors.Default
+                Main.Cursor = Cursors.Default
                 MsgBox("Gagal mengirim data", MsgBoxStyle.Exclamation, "Gagal")
             End If
         Finally

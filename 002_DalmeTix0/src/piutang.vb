@@ -77,13 +77,11 @@ Public Class piutang
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("po_id")), "", dt.Rows(i).Item("po_id")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("invoice_id")), "", dt.Rows(i).Item("invoice_id")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name")), "", dt.Rows(i).Item("name")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("total")), "", FormatNumber(dt.Rows(i).Item("total"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("total")), "", FormatNumber(dt.Rows(i).Item("total"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
                         Dim cmd2 As New SQLiteCommand("SELECT SUM(total) From receive_receivables WHERE invoice_id = @invoice_id", conn)
                         cmd2.Parameters.AddWithValue("@invoice_id", dt.Rows(i).Item("invoice_id").ToString())
-                        ' Received payments are summed per invoice, not per receivable. The sum is
-                        ' converted to Integer, so sums above Integer.MaxValue throw and end the
-                        ' fill in the Catch below.
-                        Dim totalPiutang As Integer = IIf(IsDBNull(cmd2.ExecuteScalar), 0, cmd2.ExecuteScalar)
+                        ' Received payments are summed per invoice, not per receivable.
+                        Dim totalPiutang As Decimal = IIf(IsDBNull(cmd2.ExecuteScalar), 0, cmd2.ExecuteScalar)
                         cmd2.Dispose()
                         .Add(FormatNumber(totalPiutang, 0, TriState.True, TriState.UseDefault, TriState.UseDefault))
                         ' Balance is total minus received, e.g. 1,500,000 - 600,000 shows 900,000;
@@ -123,10 +121,10 @@ Public Class piutang
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("po_id")), "", dt.Rows(i).Item("po_id")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("invoice_id")), "", dt.Rows(i).Item("invoice_id")))
                         .Add(IIf(IsDBNull(dt.Rows(i).Item("name")), "", dt.Rows(i).Item("name")))
-                        .Add(IIf(IsDBNull(dt.Rows(i).Item("total")), "", FormatNumber(dt.Rows(i).Item("total"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
+                        .Add(If(IsDBNull(dt.Rows(i).Item("total")), "", FormatNumber(dt.Rows(i).Item("total"), 0, TriState.True, TriState.UseDefault, TriState.UseDefault)))
                         Dim cmd2 As New SQLiteCommand("SELECT SUM(total) From receive_receivables WHERE invoice_id = @invoice_id", conn)
                         cmd2.Parameters.AddWithValue("@invoice_id", dt.Rows(i).Item("invoice_id").ToString())
-                        Dim totalPiutang As Integer = IIf(IsDBNull(cmd2.ExecuteScalar), 0, cmd2.ExecuteScalar)
+                        Dim totalPiutang As Decimal = IIf(IsDBNull(cmd2.ExecuteScalar), 0, cmd2.ExecuteScalar)
                         cmd2.Dispose()
                         .Add(FormatNumber(totalPiutang, 0, TriState.True, TriState.UseDefault, TriState.UseDefault))
                         .Add(FormatNumber(dt.Rows(i).Item("total") - totalPiutang, 0, TriState.True, TriState.UseDefault, TriState.UseDefault))
@@ -276,7 +274,7 @@ Public Class piutang
         cmd = New SQLiteCommand("SELECT SUM(total) From receive_receivables WHERE invoice_id = @invoice_id", conn)
         cmd.Parameters.AddWithValue("@invoice_id", lv.SelectedItems(0).SubItems(3).Text)
         ' Received amount is read fresh from the database rather than from column 6.
-        Dim totalPiutang As Integer = IIf(IsDBNull(cmd.ExecuteScalar), 0, cmd.ExecuteScalar)
+        Dim totalPiutang As Decimal = IIf(IsDBNull(cmd.ExecuteScalar), 0, cmd.ExecuteScalar)
         conn.Close()
         ' SubItems(5) holds formatted text such as "1,500,000"; VB converts it back to a number
         ' using the current culture before subtracting.

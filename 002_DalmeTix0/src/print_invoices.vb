@@ -13,13 +13,12 @@ Public Class print_invoices
         Try
             '//dp
             Dim ds As New DataSet
-            ' The relative path is resolved against the process's current directory, not the
-            ' executable's folder.
-            ds.ReadXml("dp.xml")
+            ' Read from the program's folder, where Settings and invoices write these files.
+            ds.ReadXml(Application.StartupPath & "\dp.xml")
             Me.datadpBindingSource.DataSource = ds
             '//ds_invoice
             Dim ds_invoice As New DataSet
-            ds_invoice.ReadXml("ds_invoice.xml")
+            ds_invoice.ReadXml(Application.StartupPath & "\ds_invoice.xml")
             Me.data_invoiceBindingSource.DataSource = ds_invoice
 
             LoadData()

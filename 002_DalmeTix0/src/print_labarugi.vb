@@ -14,7 +14,7 @@ Public Class print_labarugi
     Private Sub print_labarugi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim dataset As New DataSet
-            dataset.ReadXml("dp.xml")
+            dataset.ReadXml(Application.StartupPath & "\dp.xml")
             datadpBindingSource.DataSource = dataset
 
             LoadData()

@@ -16,13 +16,13 @@ Public Class print_pcr
             ReportViewer1.LocalReport.SetParameters(parameters)
 
             Dim dataset As New DataSet
-            dataset.ReadXml("dp.xml")
+            dataset.ReadXml(Application.StartupPath & "\dp.xml")
             datadpBindingSource.DataSource = dataset
 
             Dim dset As New DataSet
-            ' Report rows come from this file, relative to the working directory, so it needs a
+            ' Report rows come from the file production_cost_reports wrote, so it needs a
             ' DataBaiya table to match the binding's DataMember.
-            dset.ReadXml("lapBiayaProduksi.xml")
+            dset.ReadXml(Application.StartupPath & "\lapBiayaProduksi.xml")
             DataBaiyaBindingSource.DataSource = dset
 
             ReportViewer1.LocalReport.DisplayName = "Biaya Produksi - (" & production_cost_reports.fromDate.Value.ToString("dd MM yyyy") & " - " & production_cost_reports.toDate.Value.ToString("dd MM yyyy") & ")"

@@ -18,17 +18,17 @@ Public Class print_po
         Try
 
             Dim ds As New DataSet
-            ds.ReadXml("dp.xml")
+            ds.ReadXml(Application.StartupPath & "\dp.xml")
             ' Binding a whole DataSet here works because the binding source's DataMember, set in
             ' the designer, picks the table inside it by name.
             datadpBindingSource.DataSource = ds
 
             Dim ds_po_items As New DataSet
-            ds_po_items.ReadXml("ds_po_items.xml")
+            ds_po_items.ReadXml(Application.StartupPath & "\ds_po_items.xml")
             data_po_itemsBindingSource.DataSource = ds_po_items
 
             Dim ds_po_image As New DataSet
-            ds_po_image.ReadXml("ds_po_image.xml")
+            ds_po_image.ReadXml(Application.StartupPath & "\ds_po_image.xml")
             data_po_imageBindingSource.DataSource = ds_po_image
 
 

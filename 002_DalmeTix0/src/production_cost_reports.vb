@@ -70,7 +70,7 @@ Public Class production_cost_reports
                     With .Items(.Items.Count - 1).SubItems
                         .Add(IIf(IsDBNull(ds.Rows(i)("id1")), "", ds.Rows(i)("id1")))
                         .Add(IIf(IsDBNull(ds.Rows(i)("cost_name")), "", ds.Rows(i)("cost_name")))
-                        .Add(IIf(IsDBNull(ds.Rows(i)("grand_total")), "", FormatNumber(ds.Rows(i)("grand_total"), 0, TriState.True)))
+                        .Add(If(IsDBNull(ds.Rows(i)("grand_total")), "", FormatNumber(ds.Rows(i)("grand_total"), 0, TriState.True)))
                     End With
                 End With
                 Call Bar(no)
@@ -117,10 +117,8 @@ Public Class production_cost_reports
                         ' Reads the id back from the item just added, which works because lv was
                         ' cleared at the start and no rows are removed until after this loop.
                         cmd1.Parameters.AddWithValue("@ctId", lv.Items(i).SubItems(1).Text)
-                        ' SUM gives NULL when no entry matches. Storing it in an Integer rounds
-                        ' fractional totals, and a total past Integer.MaxValue throws and ends the
-                        ' load through the Catch.
-                        Dim v1 As Integer = IIf(IsDBNull(cmd1.ExecuteScalar), 0, cmd1.ExecuteScalar)
+                        ' SUM gives NULL when no entry matches, which counts as 0.
+                        Dim v1 As Decimal = IIf(IsDBNull(cmd1.ExecuteScalar), 0, cmd1.ExecuteScalar)
 
                         ' A zero or negative total is marked "Null" so the pass below can drop
                         ' that cost type.
@@ -248,10 +246,9 @@ Public Class production_cost_reports
         If lv.Items.Count > 0 Then
             Call LoadXML()
             Dim ds As DataSet = New DataSet
-            ' A relative path is resolved against the current directory, so it reaches the file
-            ' LoadXML wrote only while that directory is Application.StartupPath.
-            ds.ReadXml("lapBiayaProduksi.xml")
-            ds.WriteXmlSchema("lapBiayaProduksi.xsd")
+            ' Reads the file LoadXML wrote, in the program's folder.
+            ds.ReadXml(Application.StartupPath & "\lapBiayaProduksi.xml")
+            ds.WriteXmlSchema(Application.StartupPath & "\lapBiayaProduksi.xsd")
             print_pcr.ShowDialog(Me)
         Else
             notif("warning", "Tidak ada item di list")

@@ -19,24 +19,26 @@ Public Class CostTests
                                                                           End Sub)
                                                   layar.listBtn.PerformClick()
                                                   layar.addbtn.PerformClick()
-                                                  ' Both orders in turn, in the same dialog.
-                                                  For Each pesanan In {0, 1}
-                                                      layar.poCmb.SelectedIndex = pesanan
+                                                  ' Both orders in turn, in the same dialog: a saved order leaves the list. The
+                                                  ' second one's total passes Integer's range.
+                                                  For Each ongkir In {"50.000", "3.000.000.000"}
+                                                      Assert.Equal(If(ongkir = "50.000", 2, 1), layar.poCmb.Items.Count)
+                                                      layar.poCmb.SelectedIndex = 0
                                                       Assert.Equal("36", layar.itemTxt.Text)
-                                                      For Each biaya In {(0, "2000"), (1, "50000")}
+                                                      For Each biaya In {(0, "2000"), (1, ongkir.Replace(".", ""))}
                                                           layar.costCmb.SelectedIndex = biaya.Item1
                                                           layar.costTxt.Text = biaya.Item2
                                                           layar.addbtn.PerformClick()
                                                       Next
-                                                      Assert.Equal({"Jahit | 36 | 2.000 | 72.000", "Ongkir | 1 | 50.000 | 50.000"}, Rows(layar.lv))
-                                                      Assert.Equal("122.000", layar.GtotalTxt.Text)
+                                                      Assert.Equal({"Jahit | 36 | 2.000 | 72.000", "Ongkir | 1 | " & ongkir & " | " & ongkir}, Rows(layar.lv))
+                                                      Assert.Equal(If(ongkir = "50.000", "122.000", "3.000.072.000"), layar.GtotalTxt.Text)
                                                       layar.SaveBtn.PerformClick()
                                                   Next
                                                   layar.Close()
                                               End Sub)
             daftar.TambahToolStripMenuItem.PerformClick()
             Assert.Equal({"Data berhasil disimpan", "Data berhasil disimpan", "Data belum lengkap !", "Data berhasil disimpan", "Data berhasil disimpan"}, boxes.Texts)
-            Assert.Equal({"2 | 2026-03-05 | 2 | Budi | 122.000", "1 | 2026-03-05 | 1 | Budi | 122.000"}, Rows(daftar.lv).OrderByDescending(Function(r) r))
+            Assert.Equal({"2 | 2026-03-05 | 2 | Budi | 3.000.072.000", "1 | 2026-03-05 | 1 | Budi | 122.000"}, Rows(daftar.lv).OrderByDescending(Function(r) r))
             Assert.Equal("1 2, 2 2", Sql("SELECT group_concat(pc_id || ' ' || n, ', ') FROM (SELECT pc_id, COUNT(*) AS n FROM production_cost_lists GROUP BY pc_id)"))
             utama.Close()
         End Using
@@ -52,7 +54,9 @@ Public Class CostTests
             daftar.lv.Items(0).Selected = True
             OnDialog(Of add_production_costs)(Sub(layar)
                                                   layar.lv.Items(1).Selected = True
+                                                  Raise(layar.lv, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                                                   layar.hapus.PerformClick()
+                                                  Assert.False(layar.hapus.Available)
                                                   layar.SaveBtn.PerformClick()
                                                   layar.Close()
                                               End Sub)
@@ -115,9 +119,13 @@ Public Class CostTests
             WaitForLoad(utama)
             Assert.Equal({"1 | Kain | 2,50 | Meter", "2 | Benang | 10,00 | Gulung"}, Rows(layar.lv))
             Assert.Equal("12,50", layar.GtotalTxt.Text)
+            layar.lv.Items(1).Selected = True
+            Raise(layar.lv, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            layar.hapus.PerformClick()
+            Assert.False(layar.hapus.Available)
             layar.descTxt.Text = "Potong ulang"
             layar.SaveBtn.PerformClick()
-            Assert.Equal("12.50|Potong ulang|2", Sql("SELECT total || '|' || description || '|' || (SELECT COUNT(*) FROM used_item_lists) FROM used_items"))
+            Assert.Equal("2.50|Potong ulang|1", Sql("SELECT total || '|' || description || '|' || (SELECT COUNT(*) FROM used_item_lists) FROM used_items"))
             utama.ListPenggunaanBahanToolStripMenuItem.PerformClick()
             daftar = utama.MdiChildren.OfType(Of used_item_lists)().Single()
             daftar.lv.Items(0).Selected = True
@@ -149,7 +157,12 @@ Public Class CostTests
             Dim hari = Date.Today.ToString("dd-MM-yyyy")
             Assert.Equal({"2 | " & hari & " | Air | 90.000 | 1 | Kas Besar", "1 | " & hari & " | Listrik | 350.000 | 1 | Kas Besar"}, Rows(daftar.lv))
             daftar.lv.Items(1).Selected = True
+            ' The list's day-month date reads back where the culture puts the month first.
+            Dim budaya = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
             OnDialog(Of add_cost)(Sub(layar)
+                                      Threading.Thread.CurrentThread.CurrentCulture = budaya
+                                      Assert.Equal(Date.Today, layar.tanggal.Value.Date)
                                       layar.totalTxt.Text = "400000"
                                       layar.savebtn.PerformClick()
                                   End Sub)
@@ -169,6 +182,7 @@ Public Class CostTests
     Public Sub ProductionCostReports_PrintsEachCostTypesTotalForTheRange()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedProductionCost()
+            Sql("UPDATE production_cost_lists SET total = 3000000000, grand_total = 3000000000 WHERE ct_id = 2")
             Dim utama = SignIn()
             Dim daftar As IEnumerable(Of String) = Nothing, laporan As String = Nothing
             OnDialog(Of production_cost_reports)(Sub(layar)
@@ -180,13 +194,16 @@ Public Class CostTests
                                                                                 laporan = cetak.ReportViewer1.RenderedText
                                                                                 cetak.Close()
                                                                             End Sub)
+                                                     ' The report's files are found in the program's folder, wherever the working folder is.
+                                                     IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
                                                      layar.Button2.PerformClick()
+                                                     IO.Directory.SetCurrentDirectory(folder.Path)
                                                      layar.Close()
                                                  End Sub)
             utama.LapListBiayaProduksiToolStripMenuItem.PerformClick()
-            Assert.Equal({"Jahit | 72.000", "Ongkir | 50.000"}, daftar)
+            Assert.Equal({"Jahit | 72.000", "Ongkir | 3.000.000.000"}, daftar)
             Dim hari = Date.Today.ToString("dd MMMM yyyy")
-            For Each nilai In {"ket: " & hari & " - " & hari, "1 | Jahit | 72.000", "2 | Ongkir | 50.000", "DalmeTix |  | "}
+            For Each nilai In {"ket: " & hari & " - " & hari, "1 | Jahit | 72.000", "2 | Ongkir | 3.000.000.000", "DalmeTix |  | "}
                 Assert.Contains(nilai, laporan)
             Next
             Assert.Equal({"Pilih mode terlebih dahulu !"}, boxes.Texts)

@@ -64,6 +64,17 @@ Public Class InvoiceTests
             WaitForLoad(utama)
             Assert.Equal({"Data berhasil diubah"}, boxes.Texts)
             Assert.Equal("1535000|1385000", Sql("SELECT grand_total || '|' || accounts_receivables.total FROM invoices JOIN accounts_receivables ON invoice_id = invoices.id"))
+            ' An invoice that had nothing left to pay gets its receivable once it has.
+            Sql("DELETE FROM accounts_receivables")
+            daftar.lv.Items(0).Selected = True
+            OnDialog(Of add_invoice)(Sub(layar)
+                                         WaitFor(Function() Not layar.Timer1.Enabled)
+                                         layar.delivery_cost.Text = "45000"
+                                         layar.savebtn.PerformClick()
+                                     End Sub)
+            daftar.UbahToolStripMenuItem.PerformClick()
+            WaitForLoad(utama)
+            Assert.Equal("1 1 1395000 Belum Lunas", Sql("SELECT po_id || ' ' || invoice_id || ' ' || total || ' ' || status FROM accounts_receivables"))
             utama.Close()
         End Using
     End Sub
@@ -100,6 +111,10 @@ Public Class InvoiceTests
             daftar.TambahToolStripMenuItem.PerformClick()
             Assert.Equal({"Pilih Purchase Order / PO terlebih dahulu!", "Data berhasil disimpan"}, boxes.Texts)
             Assert.Equal({"1 | 1 | 1 | Budi | 1.525.000 | 0 | 1.525.000 | Belum Lunas"}, Rows(daftar.lv))
+            ' Payments past Integer's range are summed as they are.
+            Sql("INSERT INTO receive_receivables (accreceiv_id, invoice_id, po_id, date, total, cash_id) VALUES (1, 1, 1, '2026-03-06', 3000000000, 1)")
+            daftar.Tampil()
+            Assert.Equal({"1 | 1 | 1 | Budi | 1.525.000 | 3.000.000.000 | -2.998.475.000 | Belum Lunas"}, Rows(daftar.lv))
             utama.Close()
         End Using
     End Sub

@@ -39,6 +39,15 @@ Public Class MasterTests
             Assert.Equal("Konveksi Maju Bandung Jawa Barat Jl. Asia Afrika 8 0227", String.Join(" ", profil.Tables("datadp").Rows(0).ItemArray.Take(5)))
             Assert.IsType(Of Byte())(profil.Tables("datadp").Rows(0)("logo"))
             Assert.True(File.Exists(Path.Combine(folder.Path, "dp.xsd")))
+            ' A profile without a logo opens, and dp.xml is written without one.
+            Sql("UPDATE settings SET logo = NULL")
+            OnDialog(Of Settings)(Sub(layar) layar.Close())
+            utama.PengaturanUmumToolStripMenuItem.PerformClick()
+            Assert.Equal(2, boxes.Texts.Count)
+            profil = New DataSet()
+            profil.ReadXml(Path.Combine(folder.Path, "dp.xml"))
+            Assert.Equal("Konveksi Maju", profil.Tables("datadp").Rows(0)("name"))
+            Assert.True(IsDBNull(profil.Tables("datadp").Rows(0)("logo")))
             utama.Close()
         End Using
     End Sub

@@ -45,6 +45,9 @@ Public Class MoneyTests
             utama.TambahModalToolStripMenuItem.PerformClick()
             Dim daftar = utama.MdiChildren.OfType(Of capitals)().Single()
             OnDialog(Of add_capital)(Sub(layar)
+                                         ' Pasted text that is no number stays as it is.
+                                         layar.totalTxt.Text = "Rp lima"
+                                         Assert.Equal("Rp lima", layar.totalTxt.Text)
                                          layar.savebtn.PerformClick()
                                          layar.Close()
                                      End Sub)

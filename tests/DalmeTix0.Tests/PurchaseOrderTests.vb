@@ -88,7 +88,10 @@ Public Class PurchaseOrderTests
             SeedOrder()
             Dim cetak As New print_po()
             cetak.LoadData("1")
+            ' The files LoadData wrote are read from the program's folder, wherever the working folder is.
+            IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
             cetak.Show()
+            IO.Directory.SetCurrentDirectory(folder.Path)
             Dim laporan = cetak.ReportViewer1.RenderedText
             For Each nilai In {"customer: Budi", "model: Kaos", "date: 05/03/2026", "finish_date: 20/03/2026", "color: Hitam", "total: 36", "Dewasa | L | 12", "Anak | M | 24", "DalmeTix |  |  |  |  | ("}
                 Assert.Contains(nilai, laporan)
@@ -102,12 +105,14 @@ Public Class PurchaseOrderTests
     Public Sub PurchaseOrder_MovesAFinishedOrderToTheSecondListAndBack()
         Using folder As New ProgramFolder(), boxes As New Dialogs()
             SeedOrder()
+            ' An order with no finish date or down payment is listed with those cells empty.
+            Sql("UPDATE purchase_orders SET finish_date = NULL, dp = NULL")
             Dim utama = SignIn()
             Dim daftar = OrderList(utama)
             daftar.SelesaiToolStripMenuItem.PerformClick()
             WaitForLoad(utama)
             Assert.Empty(daftar.lv.Items)
-            Assert.Equal("Selesai", daftar.lv2.Items(0).SubItems(24).Text)
+            Assert.Equal({" |  | Kas Besar | Selesai"}, Rows(daftar.lv2, 21))
             daftar.tab.SelectedIndex = 1
             daftar.lv2.Items(0).Selected = True
             daftar.ToolStripMenuItem6.PerformClick()
