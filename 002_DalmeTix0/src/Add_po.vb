@@ -853,6 +853,7 @@ Public Class Add_po
                     pct_gambar.Image = New Bitmap(Image.FromStream(gambar))
                 End Using
             End If
+            dr.Close()
 
             lv.Items.Clear()
             cmd = New SQLiteCommand("SELECT * FROM po_items INNER JOIN order_types ON po_items.order_type_id = order_types.id" & _

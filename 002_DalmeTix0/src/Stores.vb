@@ -188,8 +188,10 @@ e:
     End Sub
 
     Private Sub DaftarItemToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DaftarItemToolStripMenuItem.Click
-        Store_items.Tampil(lv.SelectedItems(0).SubItems(1).Text)
-        Store_items.ShowDialog(Me)
+        If lv.SelectedItems.Count > 0 Then
+            Store_items.Tampil(lv.SelectedItems(0).SubItems(1).Text)
+            Store_items.ShowDialog(Me)
+        End If
 
     End Sub
 End Class

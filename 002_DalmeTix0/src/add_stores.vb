@@ -419,6 +419,7 @@ Public Class add_stores
                 discountTxt.Text = FormatNumber(dr("discount"), 0, True)
                 dtcmb_cashs(CStr(dr("cash_id")))
             End If
+            dr.Close()
 
             lv.Items.Clear()
             cmd = New SQLiteCommand("SELECT * FROM store_items INNER JOIN items ON store_items.item_id = items.id WHERE store_items.store_id = @store_id order by store_items.id ASC", conn)

@@ -98,6 +98,7 @@ Public Class print_po
                 Dim fd As DateTime
                 fd = Convert.ToDateTime(dr.Item("finish_date"))
                 rpParams.Add(New Microsoft.Reporting.WinForms.ReportParameter("finish_date", fd.ToString("dd/MM/yyyy")))
+                dr.Close()
 
                 LoadXMLdItems(id)
                 LoadXMLdImage(id)
@@ -195,6 +196,7 @@ Public Class print_po
 
                         ds_po_image.Tables(0).Rows.Add(row)
                     End If
+                    dr.Close()
                 End Using
 
                 Dim ds_xml = Application.StartupPath & "\ds_po_image.xml"

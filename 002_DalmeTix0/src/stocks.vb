@@ -131,6 +131,7 @@ Public Class stocks
 						' No stored opening counts as zero.
 						.Add("0,00")
 					End If
+					mConnection.dr.Close()
 
 					'get stok_masuk
 					Dim stock_in As Decimal
@@ -204,6 +205,7 @@ Public Class stocks
 						total = 0
 						.Add("0,00")
 					End If
+					mConnection.dr.Close()
 
 					'get stok_masuk
 					Dim stock_in As Decimal
@@ -320,6 +322,7 @@ Public Class stocks
             Else
                 tots_old = 0
             End If
+            mConnection.dr.Close()
 
 
             'check stok masuk
@@ -418,6 +421,7 @@ Public Class stocks
             Else
                 tots = 0
             End If
+            mConnection.dr.Close()
 
             'get stok_masuk
             Dim stock_in As Decimal
