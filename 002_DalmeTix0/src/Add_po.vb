@@ -460,12 +460,7 @@ Public Class Add_po
     ''' back. Select puts the caret at the end, since replacing the text resets it.
     ''' </summary>
     Private Sub dpTxt_TextChanged(sender As Object, e As EventArgs) Handles dpTxt.TextChanged
-        If IsNumeric(dpTxt.Text) Then
-            dpTxt.Text = FormatNumber(dpTxt.Text, 0, TriState.True)
-            dpTxt.Select(dpTxt.Text.Length + 1, 1)
-        ElseIf dpTxt.Text = "" Then
-            dpTxt.Text = 0
-        End If
+        FormatAngka(dpTxt)
     End Sub
 
     ''' <summary>

@@ -135,7 +135,10 @@ Module AssistantModule
     End Sub
 
     ''' <summary>
-    ''' Keeps an amount box grouped as the user types, as add_capital's total does; empty becomes 0.
+    ''' Keeps an amount box grouped as the user types; empty becomes 0. Setting Text re-enters the
+    ''' box's TextChanged, where the grouped text formats to itself, so it stops; the caret goes
+    ''' back to the end. Text that is no number, such as pasted letters, is left for the save to
+    ''' report.
     ''' </summary>
     Public Sub FormatAngka(ByVal kotak As TextBox)
         If kotak.Text = "" Then

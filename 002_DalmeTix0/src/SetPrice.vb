@@ -14,15 +14,8 @@ Public Class SetPrice
 
     'format number thousands
     Private Sub priceTxt_TextChanged(sender As Object, e As EventArgs) Handles priceTxt.TextChanged
-        If IsNumeric(priceTxt.Text) Then
-            priceTxt.Text = FormatNumber(priceTxt.Text, 0, TriState.True, TriState.UseDefault, TriState.UseDefault)
-            ' Assigning Text moves the caret to the start, so it is put back at the end for typing
-            ' to continue.
-            priceTxt.Select(priceTxt.Text.Length + 1, 1)
-        ElseIf priceTxt.Text = "" Then
-            ' An emptied box shows 0, which Up_date rejects as incomplete.
-            priceTxt.Text = 0
-        End If
+        ' An emptied box shows 0, which Up_date rejects as incomplete.
+        FormatAngka(priceTxt)
     End Sub
 
     ' update price invoice items

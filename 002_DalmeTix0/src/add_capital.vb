@@ -31,17 +31,7 @@ Public Class add_capital
     End Sub
 
     Private Sub totalTxt_TextChanged(sender As Object, e As EventArgs) Handles totalTxt.TextChanged
-        If IsNumeric(totalTxt.Text) Then
-            ' Assigning Text re-enters this handler. The second pass parses the grouped text and
-            ' gives the same string, so the loop stops. The caret then goes to the end so typing
-            ' keeps appending.
-            totalTxt.Text = FormatNumber(totalTxt.Text, 0, TriState.True)
-            totalTxt.Select(totalTxt.Text.Length + 1, 1)
-        ElseIf totalTxt.Text = "" Then
-            ' An empty box becomes "0", which re-enters this handler and formats it.
-            totalTxt.Text = 0
-        End If
-        ' Pasted text that is not a number is left as it is; saving then reports it.
+        FormatAngka(totalTxt)
     End Sub
     Private Sub Bersih()
         totalTxt.Text = ""

@@ -103,18 +103,8 @@ Public Class add_production_costs
     End Sub
 
     Private Sub costTxt_TextChanged(sender As Object, e As EventArgs) Handles costTxt.TextChanged
-        If IsNumeric(costTxt.Text) Then
-            ' Setting Text raises TextChanged again. The second pass reformats an already grouped
-            ' string to the same text, so the handler settles. For example, "1500000" becomes
-            ' "1,500,000" with the locale's grouping symbol.
-            costTxt.Text = FormatNumber(costTxt.Text, 0, TriState.True)
-            ' Assigning Text moves the caret to the start; this puts it back at the end so typing
-            ' can continue.
-            costTxt.Select(costTxt.Text.Length + 1, 1)
-        ElseIf costTxt.Text = "" Then
-            ' An emptied box is written back as 0, so clearing it after an add leaves 0 showing.
-            costTxt.Text = 0
-        End If
+        ' An emptied box is written back as 0, so clearing it after an add leaves 0 showing.
+        FormatAngka(costTxt)
     End Sub
 
     Private Sub listBtn_Click(sender As Object, e As EventArgs) Handles listBtn.Click

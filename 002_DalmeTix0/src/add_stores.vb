@@ -272,12 +272,7 @@ Public Class add_stores
         End If
     End Sub
     Private Sub discountTxt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles discountTxt.TextChanged
-        If IsNumeric(discountTxt.Text) Then
-            discountTxt.Text = FormatNumber(discountTxt.Text, 0, True)
-            discountTxt.Select(discountTxt.Text.Length + 1, 1)
-        ElseIf discountTxt.Text = "" Then
-            discountTxt.Text = 0
-        End If
+        FormatAngka(discountTxt)
     End Sub
     Private Sub savebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savebtn.Click
         Try

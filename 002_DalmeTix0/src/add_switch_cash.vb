@@ -68,17 +68,7 @@ Public Class add_switch_cash
     End Sub
 
     Private Sub totalTxt_TextChanged(sender As Object, e As EventArgs) Handles totalTxt.TextChanged
-        If IsNumeric(totalTxt.Text) Then
-            ' This regroups the digits, e.g. "1234567" becomes "1,234,567" under an English
-            ' culture. Setting Text raises TextChanged again, but the already grouped text formats
-            ' to itself, so the recursion stops.
-            totalTxt.Text = FormatNumber(totalTxt.Text, 0, TriState.True)
-            ' Setting Text puts the caret at the start, so it is moved back to the end for
-            ' continued typing.
-            totalTxt.Select(totalTxt.Text.Length + 1, 1)
-        ElseIf totalTxt.Text = "" Then
-            totalTxt.Text = 0
-        End If
+        FormatAngka(totalTxt)
     End Sub
 
     Private Sub Bersih()
