@@ -1,33 +1,8 @@
 namespace WbemScripting
 {
     using System.Runtime.InteropServices;
-    using System.Runtime.InteropServices.ComTypes;
-    using System.Runtime.CompilerServices;
     
     
-    /// <summary>
-    /// COM coclass wrapper: instances are created through COM (FCanCreate), not constructed in
-    /// managed code, and events raised by the object arrive through the ISWbemSinkEvents source
-    /// interface listed here. The doubled trailing null ends the source-interface list.
-    /// </summary>
-    [ClassInterfaceAttribute(ClassInterfaceType.None)]
-    [ComSourceInterfacesAttribute("WbemScripting.ISWbemSinkEvents\0\0")]
-    [ComImportAttribute()]
-    [GuidAttribute("75718C9A-F029-11D1-A1AC-00C04FB6C223")]
-    [TypeLibTypeAttribute(TypeLibTypeFlags.FCanCreate)]
-    public class SWbemSinkClass : ISWbemSink, SWbemSink, ISWbemSinkEvents_Event
-    {
-        
-        /// <summary>
-        /// InternalCall with extern means the runtime forwards this call to the COM object by
-        /// dispatch id 1, so the DispId must match the type library or Cancel reaches the wrong
-        /// member.
-        /// </summary>
-        [MethodImplAttribute(MethodImplOptions.InternalCall)]
-        [DispIdAttribute(1)]
-        public virtual extern void Cancel();
-    }
-
     [GuidAttribute("BF078C2A-07D9-11D2-8B21-00600806D9B6")]
     public enum WbemTimeout
     {
