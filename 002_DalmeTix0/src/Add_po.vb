@@ -606,12 +606,12 @@ Public Class Add_po
                         byteArray = gambar.GetBuffer()
                     End Using
 
-                    Dim qrY = "INSERT INTO purchase_orders(id,date,customer_id,model_id,fabric_color,material,cut_pattern,catalog,type_id,label_id,press_id," & _
+                    Dim query = "INSERT INTO purchase_orders(id,date,customer_id,model_id,fabric_color,material,cut_pattern,catalog,type_id,label_id,press_id," & _
                     "note,sew_label,sew_rib,sew_stick,sew_opp,packing_hantag,packing_pricetag,packing_hanger,packing_opp,finish_date,dp,cash_id,img)" & _
                     "values(@id,@date,@customer_id,@model_id,@fabric_color,@material,@cut_pattern,@catalog,@type_id,@label_id,@press_id," & _
                     "@note,@sew_label,@sew_rib,@sew_stick,@sew_opp,@packing_hantag,@packing_pricetag,@packing_hanger,@packing_opp,@finish_date,@dp,@cash_id,@img )"
 
-                    cmd = New SQLiteCommand(qrY, conn)
+                    cmd = New SQLiteCommand(query, conn)
                     cmd.Parameters.AddWithValue("@id", idTxt.Text)
                     ' Dates are stored as yyyy-MM-dd text, and Tampil_Edit reads them back into
                     ' the pickers.
@@ -646,8 +646,8 @@ Public Class Add_po
                         ' gives items 10000, 10001 and 10002, so they cannot meet another PO's.
                         Dim ids As String = idTxt.Text & i
 
-                        Dim mySelect2 As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
-                        cmd = New SQLiteCommand(mySelect2, conn)
+                        Dim itemQuery As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
+                        cmd = New SQLiteCommand(itemQuery, conn)
                         cmd.Parameters.AddWithValue("@id", ids)
                         cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
                         cmd.Parameters.AddWithValue("@order_type_id", lv.Items(i).SubItems(0).Text)
@@ -692,13 +692,13 @@ Public Class Add_po
                         byteArray = gambar.GetBuffer()
                     End Using
 
-                    Dim qrY As String = "UPDATE purchase_orders SET date = @date,customer_id = @customer_id,model_id =@model_id," & _
+                    Dim query As String = "UPDATE purchase_orders SET date = @date,customer_id = @customer_id,model_id =@model_id," & _
                         "fabric_color =@fabric_color,material =@material,cut_pattern =@cut_pattern,catalog =@catalog,type_id =@type_id," & _
                         "label_id =@label_id,press_id =@press_id,note =@note,sew_label =@sew_label,sew_rib =@sew_rib,sew_stick =@sew_stick," & _
                         "sew_opp =@sew_opp,packing_hantag =@packing_hantag,packing_pricetag =@packing_pricetag,packing_hanger =@packing_hanger," & _
                         "packing_opp =@packing_opp,finish_date =@finish_date,dp =@dp,cash_id =@cash_id,img =@img  WHERE id =@id"
 
-                    cmd = New SQLiteCommand(qrY, conn)
+                    cmd = New SQLiteCommand(query, conn)
                     cmd.Parameters.AddWithValue("@date", dateTxt.Value.ToString("yyyy-MM-dd"))
                     cmd.Parameters.AddWithValue("@customer_id", Convert.ToString(custCmb.SelectedItem.Value))
                     cmd.Parameters.AddWithValue("@model_id", Convert.ToString(modelCmb.SelectedItem.Value))
@@ -741,8 +741,8 @@ Public Class Add_po
                     For i = 0 To lv.Items.Count - 1
                         Dim ids As String = idTxt.Text & i
 
-                        Dim mySelect2 As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
-                        cmd = New SQLiteCommand(mySelect2, conn)
+                        Dim itemQuery As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
+                        cmd = New SQLiteCommand(itemQuery, conn)
                         cmd.Parameters.AddWithValue("@id", ids)
                         cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
                         cmd.Parameters.AddWithValue("@order_type_id", lv.Items(i).SubItems(0).Text)

@@ -19,9 +19,9 @@ Public Class Main
 
         ' Sign-in is an ordinary MDI child. TopMenu starts disabled and TS_name starts hidden, and
         ' nothing in this method enables them.
-        Dim dummy As New login
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New login
+        form.MdiParent = Me
+        form.Show()
 
     End Sub
 
@@ -32,9 +32,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Users
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Users
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Daftar Pengguna"
     End Sub
 
@@ -43,9 +43,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Home
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Home
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda"
     End Sub
 
@@ -74,9 +74,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New login
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New login
+        form.MdiParent = Me
+        form.Show()
         TS_name.Visible = False
         navTxt.Visible = False
         navTxt.Text = ""
@@ -88,9 +88,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Customers
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Customers
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Pelanggan"
     End Sub
 
@@ -99,9 +99,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Suppliers
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Suppliers
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Pemasok"
     End Sub
 
@@ -110,9 +110,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Items
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Items
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Bahan / Item"
     End Sub
 
@@ -121,9 +121,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Stores
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Stores
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Persediaan"
     End Sub
 
@@ -132,9 +132,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New add_stores
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New add_stores
+        form.MdiParent = Me
+        form.Show()
         ' ActiveMdiChild is the add_stores form only because every other child was just closed. If
         ' another child were still open, this cast would throw.
         DirectCast(Me.ActiveMdiChild, add_stores).savebtn.Text = "Simpan"
@@ -146,9 +146,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Purchase_order
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Purchase_order
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Purchase Order (PO)"
     End Sub
 
@@ -157,9 +157,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Add_po
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Add_po
+        form.MdiParent = Me
+        form.Show()
         ' Same rule as above: the cast depends on the new Add_po being the only child.
         DirectCast(Me.ActiveMdiChild, Add_po).savebtn.Text = "Simpan"
         navTxt.Text = "Beranda > Tambah Purchase Order (PO)"
@@ -179,9 +179,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New invoices
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New invoices
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Invoice"
     End Sub
 
@@ -190,9 +190,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New piutang
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New piutang
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Piutang"
     End Sub
 
@@ -201,9 +201,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New production_cost
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New production_cost
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Biaya Produksi"
     End Sub
 
@@ -216,9 +216,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New add_used_items
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New add_used_items
+        form.MdiParent = Me
+        form.Show()
         ' The same add_used_items form is labelled here for adding. The labels must be set after
         ' Show, while it is the active child.
         DirectCast(Me.ActiveMdiChild, add_used_items).Text = "Tambah pengunaan bahan"
@@ -232,9 +232,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New used_item_lists
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New used_item_lists
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Penggunaan Bahan"
     End Sub
 
@@ -243,9 +243,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New costs
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New costs
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Biaya Lain-Lain"
     End Sub
 
@@ -254,9 +254,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New Cashs
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New Cashs
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Kas"
     End Sub
 
@@ -265,9 +265,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New capitals
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New capitals
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Tambah Modal"
     End Sub
 
@@ -276,9 +276,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New switch_cashs
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New switch_cashs
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Pindah Kas"
     End Sub
 
@@ -287,9 +287,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New stocks
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New stocks
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Stok"
     End Sub
 
@@ -298,9 +298,9 @@ Public Class Main
             childForm.Close()
         Next
 
-        Dim dummy As New labarugi
-        dummy.MdiParent = Me
-        dummy.Show()
+        Dim form As New labarugi
+        form.MdiParent = Me
+        form.Show()
         navTxt.Text = "Beranda > Labarugi"
     End Sub
 
@@ -404,9 +404,9 @@ Public Class Main
                     childForm.Close()
                 Next
 
-                Dim dummy As New Home
-                dummy.MdiParent = Me
-                dummy.Show()
+                Dim form As New Home
+                form.MdiParent = Me
+                form.Show()
                 navTxt.Text = "Beranda"
             End If
         Catch ex As Exception

@@ -48,8 +48,8 @@ Public Class Store_items
                         ' Quantity is parsed as en-US and shown as id-ID, so 1234.5 becomes
                         ' "1.234,50". A null quantity makes the parse throw, which leaves the rows
                         ' added so far.
-                        Dim nmdouble As Decimal = Decimal.Parse(dt.Rows(i).Item("quantity").ToString(), CultureInfo.GetCultureInfo("en-US"))
-                        .Add(nmdouble.ToString("N", CultureInfo.GetCultureInfo("id-ID")))
+                        Dim qty As Decimal = Decimal.Parse(dt.Rows(i).Item("quantity").ToString(), CultureInfo.GetCultureInfo("en-US"))
+                        .Add(qty.ToString("N", CultureInfo.GetCultureInfo("id-ID")))
                         .Add(If(IsDBNull(dt.Rows(i).Item("total_price")) = True, "", FormatNumber(dt.Rows(i).Item("total_price"), 0, TriState.True)))
                     End With
 

@@ -110,9 +110,9 @@ e:
         For Each f As Form In Main.MdiChildren
             f.Close()
         Next
-        Dim ap As New add_stores
-        ap.MdiParent = Main
-        ap.Show()
+        Dim form As New add_stores
+        form.MdiParent = Main
+        form.Show()
         ' The cast relies on the form just shown being the active MDI child, which is why the
         ' other children are closed first.
         CType(Main.ActiveMdiChild, add_stores).savebtn.Text = "Simpan"
@@ -151,9 +151,9 @@ e:
                     f.Close()
                 Next
 
-                Dim ap As New add_stores
-                ap.MdiParent = Main
-                ap.Show()
+                Dim form As New add_stores
+                form.MdiParent = Main
+                form.Show()
                 CType(Main.ActiveMdiChild, add_stores).savebtn.Text = "Update"
                 ' Column 1 holds the record id, which the edit form loads from.
                 CType(Main.ActiveMdiChild, add_stores).Tampil_Edit(lv.SelectedItems(0).SubItems(1).Text)

@@ -3,7 +3,7 @@ Public Class add_capital
         ' With no cash rows, setting SelectedIndex to 0 raises an error. On Error Resume Next
         ' swallows it and leaves nothing selected.
         On Error Resume Next
-        Dim tretan As Integer = 0
+        Dim idx As Integer = 0
         cashCmb.Items.Clear()
         Call Connect()
         cmd = New SQLite.SQLiteCommand("select * from cashs order by name asc", conn)
@@ -13,15 +13,15 @@ Public Class add_capital
         For i As Integer = 0 To dt.Rows.Count - 1
             Dim item As New DictionaryEntry(dt.Rows(i).Item("name"), dt.Rows(i).Item("id"))
             cashCmb.Items.Add(item)
-            ' If no row matches, tretan stays 0 and the first cash account is selected.
+            ' If no row matches, idx stays 0 and the first cash account is selected.
             If id = dt.Rows(i).Item("id") Then
-                tretan = i
+                idx = i
             End If
         Next
         If id = "" Then
             cashCmb.SelectedIndex = 0
         Else
-            cashCmb.SelectedIndex = tretan
+            cashCmb.SelectedIndex = idx
         End If
     End Sub
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles totalTxt.KeyPress

@@ -3,7 +3,7 @@ Imports System.Data.SQLite
 Public Class add_items
     Public Sub dtcmb_units(ByVal name As String)
         On Error Resume Next
-        Dim numcount As Integer = 0
+        Dim idx As Integer = 0
         satuanCmb.Items.Clear()
         Call Connect()
         cmd = New SQLiteCommand("select * from units order by name asc", conn)
@@ -18,12 +18,12 @@ Public Class add_items
             ' If no name matches, the first unit stays selected. If the name appears more than
             ' once, the last match wins.
             If (name = dt.Rows(i)("name")) Then
-                numcount = i
+                idx = i
             End If
         Next
         ' With no units, setting index 0 raises an error, and On Error Resume Next skips it,
         ' leaving nothing selected.
-        satuanCmb.SelectedIndex = numcount
+        satuanCmb.SelectedIndex = idx
     End Sub
 
     Private Sub bersih()

@@ -1,6 +1,6 @@
 Imports System.Data.SQLite
 Public Class add_production_costs
-    Sub Hlv1()
+    Sub header_lv()
         ' The column order is relied on elsewhere: SubItems 0 is the cost type id, 2 the qty, 3
         ' the total and 4 the grand total. The early exit stops the columns being added again when
         ' the form is reloaded.
@@ -83,7 +83,7 @@ Public Class add_production_costs
     End Sub
 
     Private Sub add_production_costs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call Hlv1()
+        Call header_lv()
         ' The form's mode is carried in SaveBtn.Text: "Simpan" inserts and "Update" edits. In
         ' update mode the order list is not reloaded here, and Tampil_List reads whatever poCmb
         ' item is already selected.

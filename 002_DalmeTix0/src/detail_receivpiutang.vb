@@ -1,7 +1,7 @@
 Imports System.Data.SQLite
 Public Class detail_receivpiutang
 
-    Public Sub Hlv1()
+    Public Sub header_lv()
         ' Adds the columns only once, so calling this again keeps the layout as it is.
         If lv.Columns.Count <= 0 Then
             lv.Columns.Add("NO", 30, HorizontalAlignment.Center)
@@ -108,7 +108,7 @@ Public Class detail_receivpiutang
                 Call Connect()
                 Dim query As String = "DELETE FROM receive_receivables where id = @id"
                 Dim delCmd As New SQLite.SQLiteCommand(query, conn)
-                ' SubItems(1) is the ID column set up in Hlv1. Changing the column order breaks
+                ' SubItems(1) is the ID column set up in header_lv. Changing the column order breaks
                 ' this lookup.
                 delCmd.Parameters.AddWithValue("@id", lv.SelectedItems(0).SubItems(1).Text)
                 delCmd.ExecuteNonQuery()
@@ -133,7 +133,7 @@ Public Class detail_receivpiutang
     End Sub
 
     Private Sub detail_receivpiutang_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call Hlv1()
+        Call header_lv()
         Call Tampil()
     End Sub
 

@@ -2,7 +2,7 @@ Public Class production_cost_reports
 
     Dim barMax As Integer = 0
 
-    Sub Hlv1()
+    Sub header_lv()
         ' Keeps the columns from being added twice if this runs again.
         If lv.Columns.Count > 0 Then Exit Sub
         lv.Columns.Add("N0", 30, HorizontalAlignment.Center)
@@ -35,7 +35,7 @@ Public Class production_cost_reports
     End Sub
 
     Private Sub production_cost_reports_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call Hlv1()
+        Call header_lv()
     End Sub
 
     'tampil semua jenis biaya beserta total biayanya

@@ -36,20 +36,20 @@ Public Class used_item_lists
     ''' </summary>
     Private Sub UbahToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UbahToolStripMenuItem.Click
         Dim pilih As ListViewItem = lv.SelectedItems(0)
-        Dim layar As New add_used_items
-        layar.MdiParent = Main
+        Dim form As New add_used_items
+        form.MdiParent = Main
         Me.Close()
-        layar.Show()
-        layar.Text = "Ubah pengunaan bahan"
-        layar.Label31.Text = "UBAH PENGGUNAAN BAHAN"
-        layar.SaveBtn.Text = "Update"
-        layar.uiidTxt.Text = pilih.SubItems(1).Text
-        layar.tanggal.Value = CDate(pilih.SubItems(2).Text)
-        layar.descTxt.Text = pilih.SubItems(5).Text
-        layar.poCmb.Items.Clear()
-        layar.poCmb.Items.Add(New DictionaryEntry(pilih.SubItems(4).Text & " - " & pilih.SubItems(3).Text, pilih.SubItems(3).Text))
-        layar.poCmb.SelectedIndex = 0
-        layar.Tampil_Edit(pilih.SubItems(1).Text)
+        form.Show()
+        form.Text = "Ubah pengunaan bahan"
+        form.Label31.Text = "UBAH PENGGUNAAN BAHAN"
+        form.SaveBtn.Text = "Update"
+        form.uiidTxt.Text = pilih.SubItems(1).Text
+        form.tanggal.Value = CDate(pilih.SubItems(2).Text)
+        form.descTxt.Text = pilih.SubItems(5).Text
+        form.poCmb.Items.Clear()
+        form.poCmb.Items.Add(New DictionaryEntry(pilih.SubItems(4).Text & " - " & pilih.SubItems(3).Text, pilih.SubItems(3).Text))
+        form.poCmb.SelectedIndex = 0
+        form.Tampil_Edit(pilih.SubItems(1).Text)
         Main.navTxt.Text = "Beranda > Ubah Penggunaan Bahan"
     End Sub
 
