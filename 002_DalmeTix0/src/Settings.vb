@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports System.IO
 Imports System.Drawing.Imaging
 Imports System.Data.SQLite

@@ -1,5 +1,3 @@
-Imports DalmeTix._0
-
 Public Class CostTests
     <Fact>
     Public Sub AddProductionCosts_SavesCostLinesForEachOrder()

@@ -1,5 +1,3 @@
-Imports DalmeTix._0
-
 Public Class InvoiceTests
     ''' <summary>Opens Operasional > Invoice, waits for its list and selects the first invoice.</summary>
     Private Function InvoiceList(ByVal utama As Main) As invoices

@@ -1,5 +1,3 @@
-Imports DalmeTix._0
-
 Public Class MoneyTests
     <Fact>
     Public Sub Cashs_AddsAndRenamesAccountsAndShowsTheirBalances()

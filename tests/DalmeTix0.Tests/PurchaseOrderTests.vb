@@ -1,5 +1,3 @@
-Imports DalmeTix._0
-
 Public Class PurchaseOrderTests
     ''' <summary>Opens Operasional > Daftar PO and selects the first order in progress.</summary>
     Private Function OrderList(ByVal utama As Main) As Purchase_order

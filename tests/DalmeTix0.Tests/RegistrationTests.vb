@@ -1,5 +1,4 @@
 Imports System.IO
-Imports DalmeTix._0
 
 Public Class RegistrationTests
     <Fact>

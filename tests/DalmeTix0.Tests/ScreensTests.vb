@@ -1,5 +1,3 @@
-Imports DalmeTix._0
-
 Public Class ScreensTests
     <Fact>
     Public Sub Login_EnablesTheMenuOnlyForAMatchingUser()

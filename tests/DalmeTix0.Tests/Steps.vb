@@ -1,5 +1,4 @@
 Imports System.Data.SQLite
-Imports DalmeTix._0
 
 ''' <summary>
 ''' What the tests do as a user does: sign in, wait while the screens' timers load them, and put
