@@ -112,14 +112,14 @@ Public Class stocks
 			For a = 0 To dt.Rows.Count - 1
 				lv.Items.Add(no)
 				With lv.Items(lv.Items.Count - 1).SubItems
-					.Add(IIf(IsDBNull(dt.Rows(CInt(a))("name")), "", dt.Rows(CInt(a))("name")))
+					.Add(IIf(IsDBNull(dt.Rows(a)("name")), "", dt.Rows(a)("name")))
 
 					Dim total As Decimal = 0
 					'SELECT FIRST STOCKS
 					mConnection.cmd = New SQLiteCommand("SELECT * From first_stocks WHERE mys = @mys", mConnection.conn)
 					' Opening balance key "MM-YYYY-itemid", the same format Update_first_stock
 					' writes.
-					mConnection.cmd.Parameters.AddWithValue("@mys", monthCmb.SelectedItem.value & "-" & tahun.Value & "-" & dt.Rows(CInt(a))("id"))
+					mConnection.cmd.Parameters.AddWithValue("@mys", monthCmb.SelectedItem.value & "-" & tahun.Value & "-" & dt.Rows(a)("id"))
 					mConnection.dr = mConnection.cmd.ExecuteReader
 					mConnection.dr.Read()
 					If mConnection.dr.HasRows Then
@@ -136,7 +136,7 @@ Public Class stocks
 					'get stok_masuk
 					Dim stock_in As Decimal
 					Dim stock_in_cmd As New SQLiteCommand("SELECT SUM(store_items.quantity) FROM store_items LEFT JOIN stores ON stores.id =  store_items.store_id WHERE store_items.item_id = @item_id AND Strftime('%Y-%m', stores.date) = @ym", mConnection.conn)
-					stock_in_cmd.Parameters.AddWithValue("@item_id", dt.Rows(CInt(a))("id").ToString)
+					stock_in_cmd.Parameters.AddWithValue("@item_id", dt.Rows(a)("id").ToString)
 					' strftime('%Y-%m') yields "YYYY-MM", so year and month are joined in that
 					' order here, unlike the mys key.
 					stock_in_cmd.Parameters.AddWithValue("@ym", tahun.Value & "-" & monthCmb.SelectedItem.value)
@@ -147,7 +147,7 @@ Public Class stocks
 					'get stok_keluar
 					Dim stock_out As Decimal
 					Dim stock_out_cmd As New SQLiteCommand("SELECT SUM(used_item_lists.total) FROM used_item_lists LEFT JOIN used_items ON used_items.id = used_item_lists.ui_id WHERE used_item_lists.item_id = @item_id AND Strftime('%Y-%m', used_items.date) = @ym", mConnection.conn)
-					stock_out_cmd.Parameters.AddWithValue("@item_id", dt.Rows(CInt(a))("id").ToString)
+					stock_out_cmd.Parameters.AddWithValue("@item_id", dt.Rows(a)("id").ToString)
 					stock_out_cmd.Parameters.AddWithValue("@ym", tahun.Value & "-" & monthCmb.SelectedItem.value)
 					stock_out = IIf(IsDBNull(stock_out_cmd.ExecuteScalar), 0, stock_out_cmd.ExecuteScalar)
 					.Add((FormatNumber(stock_out, 2, , , TriState.True)))
@@ -159,7 +159,7 @@ Public Class stocks
 					tots = tots - stock_out
 					.Add((FormatNumber(tots, 2, , , TriState.True)))
 
-					.Add(IIf(IsDBNull(dt.Rows(CInt(a))("name1")), "", dt.Rows(CInt(a))("name1")))
+					.Add(IIf(IsDBNull(dt.Rows(a)("name1")), "", dt.Rows(a)("name1")))
 				End With
 				no = no + 1
 			Next
@@ -189,12 +189,12 @@ Public Class stocks
 			For a = 0 To dt.Rows.Count - 1
 				lv.Items.Add(no)
 				With lv.Items(lv.Items.Count - 1).SubItems
-					.Add(IIf(IsDBNull(dt.Rows(CInt(a))("name")), "", dt.Rows(CInt(a))("name")))
+					.Add(IIf(IsDBNull(dt.Rows(a)("name")), "", dt.Rows(a)("name")))
 
 					Dim total As Decimal = 0
 					'SELECT FIRST STOCKS
 					mConnection.cmd = New SQLiteCommand("SELECT * From first_stocks WHERE mys = @mys", mConnection.conn)
-					mConnection.cmd.Parameters.AddWithValue("@mys", monthCmb.SelectedItem.value & "-" & tahun.Value & "-" & dt.Rows(CInt(a))("id"))
+					mConnection.cmd.Parameters.AddWithValue("@mys", monthCmb.SelectedItem.value & "-" & tahun.Value & "-" & dt.Rows(a)("id"))
 					mConnection.dr = mConnection.cmd.ExecuteReader
 					mConnection.dr.Read()
 					If mConnection.dr.HasRows Then
@@ -210,7 +210,7 @@ Public Class stocks
 					'get stok_masuk
 					Dim stock_in As Decimal
 					Dim stock_in_cmd As New SQLiteCommand("SELECT SUM(store_items.quantity) FROM store_items LEFT JOIN stores ON stores.id =  store_items.store_id WHERE store_items.item_id = @item_id AND Strftime('%Y-%m', stores.date) = @ym", mConnection.conn)
-					stock_in_cmd.Parameters.AddWithValue("@item_id", dt.Rows(CInt(a))("id").ToString)
+					stock_in_cmd.Parameters.AddWithValue("@item_id", dt.Rows(a)("id").ToString)
 					stock_in_cmd.Parameters.AddWithValue("@ym", tahun.Value & "-" & monthCmb.SelectedItem.value)
 					stock_in = IIf(IsDBNull(stock_in_cmd.ExecuteScalar), 0, stock_in_cmd.ExecuteScalar)
 					.Add((FormatNumber(stock_in, 2, , , TriState.True)))
@@ -218,7 +218,7 @@ Public Class stocks
 					'get stok_keluar
 					Dim stock_out As Decimal
 					Dim stock_out_cmd As New SQLiteCommand("SELECT SUM(used_item_lists.total) FROM used_item_lists LEFT JOIN used_items ON used_items.id = used_item_lists.ui_id WHERE used_item_lists.item_id = @item_id AND Strftime('%Y-%m', used_items.date) = @ym", mConnection.conn)
-					stock_out_cmd.Parameters.AddWithValue("@item_id", dt.Rows(CInt(a))("id").ToString)
+					stock_out_cmd.Parameters.AddWithValue("@item_id", dt.Rows(a)("id").ToString)
 					stock_out_cmd.Parameters.AddWithValue("@ym", tahun.Value & "-" & monthCmb.SelectedItem.value)
 					stock_out = IIf(IsDBNull(stock_out_cmd.ExecuteScalar), 0, stock_out_cmd.ExecuteScalar)
 					.Add((FormatNumber(stock_out, 2, , , TriState.True)))
@@ -229,7 +229,7 @@ Public Class stocks
 					tots = tots - stock_out
 					.Add((FormatNumber(tots, 2, , , TriState.True)))
 
-					.Add(IIf(IsDBNull(dt.Rows(CInt(a))("name1")), "", dt.Rows(CInt(a))("name1")))
+					.Add(IIf(IsDBNull(dt.Rows(a)("name1")), "", dt.Rows(a)("name1")))
 				End With
 				no = no + 1
 			Next
@@ -261,7 +261,7 @@ Public Class stocks
         Dim no As Integer = 1
         Dim b As Integer
         For b = 0 To dt.Rows.Count - 1
-            Dim item_id As Integer = dt.Rows(CInt(b))("id")
+            Dim item_id As Integer = dt.Rows(b)("id")
 
             'OLD STOCK
             Dim prevMonth As String = ""
@@ -329,7 +329,7 @@ Public Class stocks
             'get stok_masuk_old
             Dim stock_in_old As Decimal
             Dim stock_in_cmd_old As New SQLiteCommand("SELECT SUM(store_items.quantity) FROM store_items LEFT JOIN stores ON stores.id =  store_items.store_id WHERE store_items.item_id = @item_id AND Strftime('%Y-%m', stores.date) = @ym", mConnection.conn)
-            stock_in_cmd_old.Parameters.AddWithValue("@item_id", dt.Rows(CInt(b))("id").ToString)
+            stock_in_cmd_old.Parameters.AddWithValue("@item_id", dt.Rows(b)("id").ToString)
             stock_in_cmd_old.Parameters.AddWithValue("@ym", prevYear & "-" & prevMonth)
             stock_in_old = IIf(IsDBNull(stock_in_cmd_old.ExecuteScalar), 0, stock_in_cmd_old.ExecuteScalar)
 
@@ -337,7 +337,7 @@ Public Class stocks
             'get stok_keluar_old
             Dim stock_out_old As Decimal
             Dim stock_out_cmd_old As New SQLiteCommand("SELECT SUM(used_item_lists.total) FROM used_item_lists LEFT JOIN used_items ON used_items.id = used_item_lists.ui_id WHERE used_item_lists.item_id = @item_id AND Strftime('%Y-%m', used_items.date) = @ym", mConnection.conn)
-            stock_out_cmd_old.Parameters.AddWithValue("@item_id", dt.Rows(CInt(b))("id").ToString)
+            stock_out_cmd_old.Parameters.AddWithValue("@item_id", dt.Rows(b)("id").ToString)
             stock_out_cmd_old.Parameters.AddWithValue("@ym", prevYear & "-" & prevMonth)
             stock_out_old = IIf(IsDBNull(stock_out_cmd_old.ExecuteScalar), 0, stock_out_cmd_old.ExecuteScalar)
 
@@ -426,7 +426,7 @@ Public Class stocks
             'get stok_masuk
             Dim stock_in As Decimal
             Dim stock_in_cmd As New SQLiteCommand("SELECT SUM(store_items.quantity) FROM store_items LEFT JOIN stores ON stores.id =  store_items.store_id WHERE store_items.item_id = @item_id AND Strftime('%Y-%m', stores.date) = @ym", mConnection.conn)
-            stock_in_cmd.Parameters.AddWithValue("@item_id", dt.Rows(CInt(b))("id").ToString)
+            stock_in_cmd.Parameters.AddWithValue("@item_id", dt.Rows(b)("id").ToString)
             stock_in_cmd.Parameters.AddWithValue("@ym", prevYear_new & "-" & prevMonth_new)
             stock_in = IIf(IsDBNull(stock_in_cmd.ExecuteScalar), 0, stock_in_cmd.ExecuteScalar)
 
@@ -434,7 +434,7 @@ Public Class stocks
             'get stok_keluar
             Dim stock_out As Decimal
             Dim stock_out_cmd As New SQLiteCommand("SELECT SUM(used_item_lists.total) FROM used_item_lists LEFT JOIN used_items ON used_items.id = used_item_lists.ui_id WHERE used_item_lists.item_id = @item_id AND Strftime('%Y-%m', used_items.date) = @ym", mConnection.conn)
-            stock_out_cmd.Parameters.AddWithValue("@item_id", dt.Rows(CInt(b))("id").ToString)
+            stock_out_cmd.Parameters.AddWithValue("@item_id", dt.Rows(b)("id").ToString)
             stock_out_cmd.Parameters.AddWithValue("@ym", prevYear_new & "-" & prevMonth_new)
             stock_out = IIf(IsDBNull(stock_out_cmd.ExecuteScalar), 0, stock_out_cmd.ExecuteScalar)
 
