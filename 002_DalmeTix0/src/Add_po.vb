@@ -11,8 +11,32 @@ Public Class Add_po
     ''' The id is year, day and month, then hour on the 24-hour clock, minute and second: 14 digits.
     ''' clear() replaces it before a new PO is shown.
     ''' </summary>
-    Dim ids As String = Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
+    Dim ids As String = IdBaru()
     Dim colors As Integer = 0
+
+    Private Function IdBaru() As String
+        Return Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
+    End Function
+
+    ''' <summary>
+    ''' Inserts the order lines under idTxt's id. Item ids are the PO id followed by the row
+    ''' index: a PO id of 1000 gives items 10000, 10001 and 10002, so they cannot meet another
+    ''' PO's.
+    ''' </summary>
+    Private Sub SimpanItem()
+        For i = 0 To lv.Items.Count - 1
+            Dim ids As String = idTxt.Text & i
+
+            Dim itemQuery As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
+            cmd = New SQLiteCommand(itemQuery, conn)
+            cmd.Parameters.AddWithValue("@id", ids)
+            cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
+            cmd.Parameters.AddWithValue("@order_type_id", lv.Items(i).SubItems(0).Text)
+            cmd.Parameters.AddWithValue("@size_id", lv.Items(i).SubItems(2).Text)
+            cmd.Parameters.AddWithValue("@qty", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , TriState.False))
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
 
     ''' <summary>
     ''' Sizes the form from lebar() and tinggi(). lv is sized first because the panel widths and
@@ -324,7 +348,7 @@ Public Class Add_po
     Private Sub clear()
         ' Same 14-digit layout as the field initializer. idTxt must hold it, because simpan and
         ' Up_date refuse "0".
-        ids = Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
+        ids = IdBaru()
         panel.Text = "ID : " & ids
         idTxt.Text = ids
 
@@ -591,7 +615,7 @@ Public Class Add_po
                 Else
                     ' The id is drawn as the order is saved. clear() draws it within a second of
                     ' the order saved before, whose id or item ids (id + row) it may repeat.
-                    idTxt.Text = Format(Now(), "yyyyddMM") & Format(Now(), "HHmmss")
+                    idTxt.Text = IdBaru()
                     panel.Text = "ID : " & idTxt.Text
                     Connect()
 
@@ -641,20 +665,7 @@ Public Class Add_po
                     cmd.Parameters.Add(New SQLite.SQLiteParameter("@img", byteArray))
                     cmd.ExecuteNonQuery()
 
-                    For i = 0 To lv.Items.Count - 1
-                        ' Item ids are the PO id followed by the row index: a PO id of 1000
-                        ' gives items 10000, 10001 and 10002, so they cannot meet another PO's.
-                        Dim ids As String = idTxt.Text & i
-
-                        Dim itemQuery As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
-                        cmd = New SQLiteCommand(itemQuery, conn)
-                        cmd.Parameters.AddWithValue("@id", ids)
-                        cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
-                        cmd.Parameters.AddWithValue("@order_type_id", lv.Items(i).SubItems(0).Text)
-                        cmd.Parameters.AddWithValue("@size_id", lv.Items(i).SubItems(2).Text)
-                        cmd.Parameters.AddWithValue("@qty", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , TriState.False))
-                        cmd.ExecuteNonQuery()
-                    Next
+                    SimpanItem()
 
                     notif("save", "")
                     conn.Close()
@@ -738,18 +749,7 @@ Public Class Add_po
                     cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
                     cmd.ExecuteNonQuery()
 
-                    For i = 0 To lv.Items.Count - 1
-                        Dim ids As String = idTxt.Text & i
-
-                        Dim itemQuery As String = "INSERT INTO po_items(id,po_id,order_type_id,size_id,qty)values(@id,@po_id,@order_type_id,@size_id,@qty)"
-                        cmd = New SQLiteCommand(itemQuery, conn)
-                        cmd.Parameters.AddWithValue("@id", ids)
-                        cmd.Parameters.AddWithValue("@po_id", idTxt.Text)
-                        cmd.Parameters.AddWithValue("@order_type_id", lv.Items(i).SubItems(0).Text)
-                        cmd.Parameters.AddWithValue("@size_id", lv.Items(i).SubItems(2).Text)
-                        cmd.Parameters.AddWithValue("@qty", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , TriState.False))
-                        cmd.ExecuteNonQuery()
-                    Next
+                    SimpanItem()
 
                     notif("update", "")
                     conn.Close()

@@ -6,8 +6,38 @@ Public Class add_stores
     ''' Built once when the form is created: day, month and year, then hour, minute and second on a
     ''' 24-hour clock, 14 digits in all. clear() reapplies this same value in insert mode.
     ''' </summary>
-    Dim ids As String = Format(Now(), "ddMMyyyy") & Format(Now(), "HHmmss")
+    Dim ids As String = IdBaru()
     Dim colors As Integer = 0
+
+    Private Function IdBaru() As String
+        Return Format(Now(), "ddMMyyyy") & Format(Now(), "HHmmss")
+    End Function
+
+    ''' <summary>
+    ''' Inserts the purchase lines under idTxt's id, on the open connection.
+    ''' </summary>
+    Private Sub SimpanBaris()
+        Dim nums As Decimal
+        For i As Integer = 0 To lv.Items.Count - 1
+            ' Quantities are shown in id-ID form, with a comma for decimals and a
+            ' dot for thousands. They are parsed back here, then written in en-US
+            ' "N" form with the grouping commas stripped: "1.234,50" becomes
+            ' 1234.5, then "1,234.50", then "1234.50".
+            nums = Decimal.Parse(lv.Items(i).SubItems(3).Text, CultureInfo.GetCultureInfo("id-ID"))
+            ' Each line id is the store id followed by the row index (id "100",
+            ' row 2 gives "1002"), so it cannot meet another purchase's lines.
+            Dim ids1 As String = (idTxt.Text & i)
+            Dim q1 As String = "INSERT INTO store_items(id,store_id,item_id,price,quantity,total_price)values(@id,@store_id,@item_id,@price,@quantity,@total_price)"
+            cmd = New SQLiteCommand(q1, conn)
+            cmd.Parameters.AddWithValue("@id", ids1)
+            cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
+            cmd.Parameters.AddWithValue("@item_id", lv.Items(i).SubItems(0).Text)
+            cmd.Parameters.AddWithValue("@price", FormatNumber(lv.Items(i).SubItems(2).Text, 0, , , False))
+            cmd.Parameters.AddWithValue("@quantity", nums.ToString("N", CultureInfo.GetCultureInfo("en-US")).Replace(",", String.Empty))
+            cmd.Parameters.AddWithValue("@total_price", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , False))
+            cmd.ExecuteNonQuery()
+        Next
+    End Sub
     ''' <summary>
     ''' The form fills the area reported by AssistantModule. The list view takes the height left
     ''' after the panels, panel3 sits under it, and modeTxt and panel4 stay right-aligned.
@@ -292,7 +322,7 @@ Public Class add_stores
                     If savebtn.Text = "Simpan" Then
                         ' The id is drawn as the purchase is saved: the one clear() shows is the id
                         ' of the purchase saved last.
-                        idTxt.Text = Format(Now(), "ddMMyyyy") & Format(Now(), "HHmmss")
+                        idTxt.Text = IdBaru()
                         Connect()
                         Dim qS As String = "INSERT INTO stores(id,date,inv_no,supplier_id,price,discount,total_price,cash_id)values(@id,@date,@inv_no,@supplier_id,@price,@discount,@total_price,@cash_id)"
                         cmd = New SQLiteCommand(qS, conn)
@@ -311,26 +341,7 @@ Public Class add_stores
                         conn.Close()
 
                         Connect()
-                        Dim nums As Decimal
-                        For i As Integer = 0 To lv.Items.Count - 1
-                            ' Quantities are shown in id-ID form, with a comma for decimals and a
-                            ' dot for thousands. They are parsed back here, then written in en-US
-                            ' "N" form with the grouping commas stripped: "1.234,50" becomes
-                            ' 1234.5, then "1,234.50", then "1234.50".
-                            nums = Decimal.Parse(lv.Items(i).SubItems(3).Text, CultureInfo.GetCultureInfo("id-ID"))
-                            ' Each line id is the store id followed by the row index (id "100",
-                            ' row 2 gives "1002"), so it cannot meet another purchase's lines.
-                            Dim ids1 As String = (idTxt.Text & i)
-                            Dim q1 As String = "INSERT INTO store_items(id,store_id,item_id,price,quantity,total_price)values(@id,@store_id,@item_id,@price,@quantity,@total_price)"
-                            cmd = New SQLiteCommand(q1, conn)
-                            cmd.Parameters.AddWithValue("@id", ids1)
-                            cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
-                            cmd.Parameters.AddWithValue("@item_id", lv.Items(i).SubItems(0).Text)
-                            cmd.Parameters.AddWithValue("@price", FormatNumber(lv.Items(i).SubItems(2).Text, 0, , , False))
-                            cmd.Parameters.AddWithValue("@quantity", nums.ToString("N", CultureInfo.GetCultureInfo("en-US")).Replace(",", String.Empty))
-                            cmd.Parameters.AddWithValue("@total_price", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , False))
-                            cmd.ExecuteNonQuery()
-                        Next
+                        SimpanBaris()
                         conn.Close()
 
                         Dim kondisi As String = "save"
@@ -362,20 +373,7 @@ Public Class add_stores
                             cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
                             cmd.ExecuteNonQuery()
 
-                            Dim nums As Decimal
-                            For i As Integer = 0 To lv.Items.Count - 1
-                                nums = Decimal.Parse(lv.Items(i).SubItems(3).Text, CultureInfo.GetCultureInfo("id-ID"))
-                                Dim ids1 As String = (idTxt.Text & i)
-                                Dim q1 As String = "INSERT INTO store_items(id,store_id,item_id,price,quantity,total_price)values(@id,@store_id,@item_id,@price,@quantity,@total_price)"
-                                cmd = New SQLiteCommand(q1, conn)
-                                cmd.Parameters.AddWithValue("@id", ids1)
-                                cmd.Parameters.AddWithValue("@store_id", idTxt.Text)
-                                cmd.Parameters.AddWithValue("@item_id", lv.Items(i).SubItems(0).Text)
-                                cmd.Parameters.AddWithValue("@price", FormatNumber(lv.Items(i).SubItems(2).Text, 0, , , False))
-                                cmd.Parameters.AddWithValue("@quantity", nums.ToString("N", CultureInfo.GetCultureInfo("en-US")).Replace(",", String.Empty))
-                                cmd.Parameters.AddWithValue("@total_price", FormatNumber(lv.Items(i).SubItems(4).Text, 0, , , False))
-                                cmd.ExecuteNonQuery()
-                            Next
+                            SimpanBaris()
                             trans.Commit()
                         End Using
                         conn.Close()
