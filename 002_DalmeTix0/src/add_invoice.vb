@@ -518,12 +518,8 @@ Public Class add_invoice
 
     Private Sub balanceTxt_TextChanged(sender As Object, e As EventArgs) Handles balanceTxt.TextChanged
         ' The message shows while the balance is negative and is cleared otherwise.
-        If balanceTxt.Text <= 0 Then
-            If balanceTxt.Text < 0 Then
-                sisaInfoTxt.Text = "Nilai sisa tidak boleh dibawah Rp 0"
-            Else
-                sisaInfoTxt.Text = ""
-            End If
+        If balanceTxt.Text < 0 Then
+            sisaInfoTxt.Text = "Nilai sisa tidak boleh dibawah Rp 0"
         Else
             sisaInfoTxt.Text = ""
         End If
